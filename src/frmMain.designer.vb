@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuDashUndoRedo As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuCut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCopy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPaste As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuClear As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSelectAll As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashFind As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuFind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReplace As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashGotoLine As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuGoToCharacter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGoToLine As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuView As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuZoom As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashWordWrap As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWordWrap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashRefresh As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsert As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsDateTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertHorizontalRule As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertHyperlink As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertImage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInsertTable As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFormat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFormatFont As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashFont As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuBold As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuItalic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUnderline As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptions As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSpelling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWindow As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTileHorizontally As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTileVertically As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCascade As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArrangeIcons As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpContents As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTutorials As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashHelpContentsandIndex As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuQuickStartBar As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashQuickStartBar As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuWebMMASite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTechSupport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDashOnlineAssistance As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tabDocuments As System.Windows.Forms.TabControl
+End Class
