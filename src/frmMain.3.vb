@@ -180,7 +180,7 @@ Error_Capture:
         NewWebpageFrame.UpdateDocumentColourCoding(False)
         EnableDisableObjects(True) 'enable objects
     End Sub
-    Public Sub FindTextInCurrentDocument()
+    Public Sub FindTextInCurrentDocument(Optional ByVal SetUpAsReplace As Boolean = False)
         'Finds the text in the selected document
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
@@ -192,7 +192,7 @@ Error_Capture:
             'Visual editing, save
             SelectedWebpageDocument.SaveWYSIWYG(True)
         End If
-        SelectedWebpageDocument.FindTextInDocument(False)
+        SelectedWebpageDocument.FindTextInDocument(SetUpAsReplace)
     End Sub
     Public Sub InsertHTMLCodeToVisualEditor(ByVal CodeToInsert As String)
         'Inserts the code into the WYSIWYG editor

@@ -1012,14 +1012,14 @@ CatchAllErrors:
         End
     End Sub
 
-    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
+    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click, btnNew.Click, lblQuickStartCreateNewWebpage.Click
         'This procedure is used to start a new HTML document
         On Error Resume Next
 
         NewDocument(True)
     End Sub
 
-    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click
+    Private Sub mnuOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOpen.Click, btnOpen.Click, lblQuickStartOpenWebpage.Click
         'This procedure is used to display the open dialog box
         On Error Resume Next
 
@@ -1087,6 +1087,290 @@ CatchAllErrors:
         On Error Resume Next
 
         RefreshTabDocuments()
+    End Sub
+
+    Private Sub mnuSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSave.Click, btnSave.Click
+        On Error Resume Next
+        CallSaveCurrentDocument()
+    End Sub
+
+    Private Sub mnuSaveAs_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSaveAs.Click
+        On Error Resume Next
+        CallSaveCurrentDocumentAs()
+    End Sub
+
+    Private Sub mnuCloseDocument_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCloseDocument.Click
+        'Close the active document; its own Closing event asks to save changes
+        On Error Resume Next
+        Me.ActiveMdiChild.Close()
+        RefreshTabDocuments()
+    End Sub
+
+    Private Sub mnuPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrint.Click, btnPrint.Click
+        On Error Resume Next
+        PrintCurrentDocument()
+    End Sub
+
+    Private Sub mnuPrintPreview_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintPreview.Click, btnPrintPreview.Click
+        On Error Resume Next
+        PrintPreview()
+    End Sub
+
+    Private Sub mnuPageSetup_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPageSetup.Click
+        On Error Resume Next
+        PrintPageSetup()
+    End Sub
+
+    Private Sub mnuPreviewInBrowser_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPreviewInBrowser.Click, btnPreviewInBrowser.Click
+        On Error Resume Next
+        PreviewInDefaultWebBrowser()
+    End Sub
+
+    Private Sub mnuUndo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUndo.Click, btnUndo.Click
+        On Error Resume Next
+        Undo()
+    End Sub
+
+    Private Sub mnuRedo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRedo.Click, btnRedo.Click
+        On Error Resume Next
+        Redo()
+    End Sub
+
+    Private Sub mnuCut_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCut.Click, btnCut.Click
+        On Error Resume Next
+        ClipboardAddData(True)
+    End Sub
+
+    Private Sub mnuCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCopy.Click, btnCopy.Click
+        On Error Resume Next
+        ClipboardAddData(False)
+    End Sub
+
+    Private Sub mnuPaste_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPaste.Click, btnPaste.Click
+        On Error Resume Next
+        ClipboardPaste()
+    End Sub
+
+    Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClear.Click
+        'Remove the selected text
+        On Error Resume Next
+        Dim CurForm As Form = Me.ActiveMdiChild
+        Dim AsWrite As frmWrite = CurForm
+        If AsWrite.VisualEditing = True Then
+            AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_DELETE)
+        Else
+            AsWrite.txtEdit.SelectedText = ""
+        End If
+    End Sub
+
+    Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
+        On Error Resume Next
+        Dim CurForm As Form = Me.ActiveMdiChild
+        Dim AsWrite As frmWrite = CurForm
+        If AsWrite.VisualEditing = True Then
+            AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_SELECTALL)
+        Else
+            AsWrite.txtEdit.SelectAll()
+        End If
+    End Sub
+
+    Private Sub mnuFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFind.Click, btnFind.Click
+        On Error Resume Next
+        FindTextInCurrentDocument()
+    End Sub
+
+    Private Sub mnuReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuReplace.Click
+        On Error Resume Next
+        FindTextInCurrentDocument(True)
+    End Sub
+
+    Private Sub mnuGoToCharacter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGoToCharacter.Click
+        On Error Resume Next
+        Dim CurForm As Form = Me.ActiveMdiChild
+        Dim AsWrite As frmWrite = CurForm
+        AsWrite.GoToCharacter()
+    End Sub
+
+    Private Sub mnuGoToLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGoToLine.Click
+        On Error Resume Next
+        Dim CurForm As Form = Me.ActiveMdiChild
+        Dim AsWrite As frmWrite = CurForm
+        AsWrite.GoToLine()
+    End Sub
+
+    Private Sub mnuBold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuBold.Click, btnBold.Click
+        On Error Resume Next
+        DocumentFormatBold()
+    End Sub
+
+    Private Sub mnuItalic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuItalic.Click, btnItalic.Click
+        On Error Resume Next
+        DocumentFormatItalic()
+    End Sub
+
+    Private Sub mnuUnderline_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUnderline.Click, btnUnderline.Click
+        On Error Resume Next
+        DocumentFormatUnderline()
+    End Sub
+
+    Private Sub btnAlignLeft_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlignLeft.Click
+        On Error Resume Next
+        DocumentFormatAlign("left")
+    End Sub
+
+    Private Sub btnCentre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCentre.Click
+        On Error Resume Next
+        DocumentFormatAlign("center")
+    End Sub
+
+    Private Sub btnRight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRight.Click
+        On Error Resume Next
+        DocumentFormatAlign("right")
+    End Sub
+
+    Private Sub mnuFormatFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuFormatFont.Click
+        On Error Resume Next
+        FormatFont()
+    End Sub
+
+    Private Sub mnuInsertHyperlink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertHyperlink.Click, btnInsertHyperlink.Click
+        On Error Resume Next
+        InsertHyperlink()
+    End Sub
+
+    Private Sub mnuInsertImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertImage.Click, btnInsertImage.Click
+        On Error Resume Next
+        InsertImage()
+    End Sub
+
+    Private Sub mnuInsertTable_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertTable.Click, btnInsertTable.Click
+        On Error Resume Next
+        InsertTable()
+    End Sub
+
+    Private Sub mnuInsertBullets_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertBullets.Click, btnInsertBullet.Click
+        On Error Resume Next
+        InsertList(False)
+    End Sub
+
+    Private Sub mnuInsertNumbering_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertNumbering.Click, btnInsertNumbering.Click
+        On Error Resume Next
+        InsertList(True)
+    End Sub
+
+    Private Sub mnuInsertHorizontalRule_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsertHorizontalRule.Click
+        On Error Resume Next
+        DocumentFormatText("<hr>", "")
+    End Sub
+
+    Private Sub mnuInsDateTime_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuInsDateTime.Click
+        On Error Resume Next
+        DocumentFormatText(CStr(Now), "")
+    End Sub
+
+    Private Sub mnuRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRefresh.Click
+        On Error Resume Next
+        UpdateDocumentColourCodingExternally()
+    End Sub
+
+    Private Sub mnuWordWrap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWordWrap.Click
+        On Error Resume Next
+        Dim CurForm As Form = Me.ActiveMdiChild
+        Dim AsWrite As frmWrite = CurForm
+        mnuWordWrap.Checked = Not mnuWordWrap.Checked
+        AsWrite.ChangeWordWrapTextSetting(mnuWordWrap.Checked)
+    End Sub
+
+    Private Sub mnuSpelling_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSpelling.Click, btnSpelling.Click
+        On Error Resume Next
+        RunSpellCheck()
+    End Sub
+
+    Private Sub mnuUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuUpgrade.Click, lblQuickStartKoalaEditUpgrade.Click
+        On Error Resume Next
+        UpgradeKoalaEdit()
+    End Sub
+
+    Private Sub mnuOptions_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuOptions.Click
+        On Error Resume Next
+        Dim OptionsDialog As New frmOptions
+        OptionsDialog.ShowDialog(Me)
+    End Sub
+
+    Private Sub mnuQuickStartBar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuQuickStartBar.Click
+        On Error Resume Next
+        ShowQuickStartBar(Not mnuQuickStartBar.Checked)
+        SaveSetting("Koala Edit", "Settings", "ShowQuickStartBar", LCase(CStr(mnuQuickStartBar.Checked)))
+    End Sub
+
+    Private Sub tabDocuments_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabDocuments.Click
+        'A tab's index is its document's index among the child forms
+        On Error Resume Next
+        Me.MdiChildren(Me.tabDocuments.SelectedIndex).Activate()
+    End Sub
+
+    Private Sub tmrClipboardCheck_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrClipboardCheck.Tick
+        'Paste is offered only while a document is open and the clipboard holds text
+        On Error Resume Next
+        Dim CanPaste As Boolean = ReturnOpenDocuments >= 1 AndAlso Clipboard.GetDataObject.GetDataPresent(DataFormats.Text)
+        Me.btnPaste.Enabled = CanPaste
+        Me.mnuPaste.Enabled = CanPaste
+    End Sub
+
+    Private Sub mnuHelpContents_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuHelpContents.Click, lblQuickStartHelp.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.koalaedit.example/help/")
+    End Sub
+
+    Private Sub mnuTutorials_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTutorials.Click, lblQuickStartTutorials.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.koalaedit.example/tutorials/")
+    End Sub
+
+    Private Sub mnuCheckForUpdates_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCheckForUpdates.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.koalaedit.example")
+    End Sub
+
+    Private Sub mnuTechSupport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTechSupport.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.branovo.example/support/")
+    End Sub
+
+    Private Sub mnuWebMMASite_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWebMMASite.Click, lblQuickStartMMASite.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.branovo.example")
+    End Sub
+
+    Private Sub mnuWebHosting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWebHosting.Click, lblQuickStartHosting.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/hosting.html")
+    End Sub
+
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+        'Register a domain name
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/domains.html")
+    End Sub
+
+    Private Sub lblQuickStartFTPSoftware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblQuickStartFTPSoftware.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/ftp.html")
+    End Sub
+
+    Private Sub lblQuickStartWWWCodeguide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblQuickStartWWWCodeguide.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/codeguide.html")
+    End Sub
+
+    Private Sub lblQuickStartWWWArticles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblQuickStartWWWArticles.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/articles.html")
+    End Sub
+
+    Private Sub lblQuickStartWWWNewsletter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblQuickStartWWWNewsletter.Click
+        On Error Resume Next
+        System.Diagnostics.Process.Start("http://www.webtool.example/newsletter.html")
     End Sub
 
 End Class

@@ -464,6 +464,7 @@ Public Class frmWrite
         ' Replacing the whole RTF in one step shows the coloured result at once. It raises
         ' TextChanged, which is why boolDirty is restored below.
         txtEdit.Rtf = txtColourCode.Rtf 'set the main text back to the new Rtf
+        AdjustForRtfCopy(lngAltStart, lngAltLength)
         ' Leaves the hidden box empty until the next pass copies the text into it again.
         txtColourCode.Text = "" 'reset the colour coding textbox
         txtColourCode.SelectionStart = ProcessingStartPosition 'set the selection start to the beginning position before colour coding began
@@ -479,6 +480,20 @@ Public Class frmWrite
         CancelColourCode = False 'reset cancelling
         ' From here on, the timer tick finds this True and no longer starts passes of its own.
         ColourCodingCompletedAtLeastOnce = True   'enable timed processing
+    End Sub
+
+    '<summary>Mono's RichTextBox, unlike Windows', keeps the carriage returns of text given to Text
+    'until an Rtf copy drops them, and reads the copy's closing paragraph mark as one more line feed.
+    'Run after txtEdit.Rtf = txtColourCode.Rtf, this takes that line feed off again and moves the
+    'saved selection back past the carriage returns dropped before it.</summary>
+    Private Sub AdjustForRtfCopy(ByRef SelectionStart As Long, ByRef SelectionLength As Long)
+        Dim SourceText As String = txtColourCode.Text
+        If UBound(Split(txtEdit.Text, vbLf)) > UBound(Split(SourceText, vbLf)) Then
+            txtEdit.Select(txtEdit.TextLength - 1, 1)
+            txtEdit.SelectedText = ""
+        End If
+        SelectionLength = Len(Replace(Mid(SourceText, 1, SelectionStart + SelectionLength), vbCr, "")) - Len(Replace(Mid(SourceText, 1, SelectionStart), vbCr, ""))
+        SelectionStart = Len(Replace(Mid(SourceText, 1, SelectionStart), vbCr, ""))
     End Sub
 
     '<summary>This procedure handles all undo and redo state registration</summary>
@@ -589,6 +604,7 @@ Public Class frmWrite
 
         'put the finished product of the formatted HTML back into the original textbox
         txtEdit.Rtf = txtColourCode.Rtf
+        AdjustForRtfCopy(lngAltStart, lngAltLength)
         txtColourCode.Text = "" 'reset the colour coding textbox
         txtColourCode.SelectionStart = ProcessingStartPosition 'set the selection start to the beginning position before colour coding began
         'reset original selection location (to last position before coding)

@@ -1,0 +1,95 @@
+''' <summary>The start, the first-run registration, the licence check, opening and visual editing.</summary>
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartOpensTheMainWindowWithAnUntitledDocument()
+        Ui.Run(Sub()
+                   Ui.Settings("AskEditingMode", "false", "RunAsMode", "1")
+                   Dim Main As frmMain = Ui.StartMain()
+                   Assert.Equal(1, Main.MdiChildren.Length)
+                   Dim Document As frmWrite = Ui.ActiveDocument(Main)
+                   Assert.Equal("Untitled 1", Document.Text)
+                   Assert.Equal(Replace(Text_Resources.ReturnDefaultStartupCode(), vbCrLf, vbLf), Document.txtEdit.Text)
+                   Assert.Equal("Enter_Title_Here", Document.txtEdit.SelectedText)
+                   Assert.True(Main.pnlQuickStart.Visible)
+                   Assert.True(Main.tabDocuments.Visible)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FirstRunAsksForTheEditionAndStoresTheFreeChoice()
+        Ui.Run(Sub()
+                   Ui.Settings("ShowSplashScreen", "false", "AskEditingMode", "false")
+                   Dim Registration As Ui.Answer = Ui.WhenShown(Of frmRegistration)(Sub(Dialog)
+                                                                                       Dialog.optKoalaEditFree.Checked = True
+                                                                                       Dialog.chkRegister.Checked = False
+                                                                                       Dialog.cmdContinue.PerformClick()
+                                                                                   End Sub)
+                   Dim Main As frmMain = Ui.StartMain()
+                   Assert.True(Registration.Seen)
+                   Assert.Equal("1", GetSetting("Koala Edit", "Settings", "RunAsMode"))
+                   Assert.Equal(1, Main.MdiChildren.Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheLicenceCheckRefusesAStoredAndATypedCode()
+        Ui.Run(Sub()
+                   Ui.QuietSettings("RegStatus", "AB12C-34DEF-5GH6I")
+                   Assert.False(General_Procedures.CheckStatus(""))
+                   Dim Main As frmMain = Ui.StartMain()
+                   Dim Refused As Ui.Answer = Ui.WhenMessage("Registration Code Not Accepted")
+                   Dim Cancelled As Ui.Answer = Ui.WhenMessage("Upgrade Cancelled")
+                   Ui.WhenShown(Of frmUpgrade)(Sub(Dialog)
+                                                   Dialog.txtRegCodeSet1.Text = "AB12C"
+                                                   Dialog.txtRegCodeSet2.Text = "34DEF"
+                                                   Dialog.txtRegCodeSet3.Text = "5GH6I"
+                                                   Dialog.cmdUpgrade.PerformClick()
+                                                   Assert.False(Dialog.pnlLicense.Visible)
+                                                   Dialog.cmdCancel.PerformClick()
+                                               End Sub)
+                   Main.mnuUpgrade.PerformClick()
+                   Assert.True(Refused.Seen)
+                   Assert.True(Cancelled.Seen)
+                   Assert.True(Main.mnuUpgrade.Available)
+                   Assert.StartsWith("Branovo Koala Edit Free Webpage Editor", Main.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAFileLoadsItAndAMissingFileSaysFileNotFound()
+        Ui.Run(Sub()
+                   Ui.QuietSettings("NewDocumentAtStartup", "false")
+                   Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+                   IO.Directory.CreateDirectory(Folder)
+                   IO.File.WriteAllText(IO.Path.Combine(Folder, "page.htm"), "<p>Hi</p>")
+                   Dim Main As frmMain = Ui.StartMain()
+                   Main.OpenDocument(Folder.Replace("/", "\") & "\page.htm")
+                   Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
+                   Assert.Equal("<p>Hi</p>", Ui.ActiveDocument(Main).txtEdit.Text)
+                   Dim NotFound As Ui.Answer = Ui.WhenMessage("File Not Found")
+                   Main.OpenDocument(IO.Path.Combine(Folder, "missing.htm"))
+                   Assert.True(NotFound.Seen)
+                   Assert.Equal(1, Main.MdiChildren.Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AnEditOnTheVisualTabComesBackToTheCode()
+        Ui.Run(Sub()
+                   Ui.QuietSettings()
+                   Dim Main As frmMain = Ui.StartMain()
+                   Dim Document As frmWrite = Ui.ActiveDocument(Main)
+                   Document.tabEditingMode.SelectedIndex = 1
+                   Ui.UserClick(Document.tabEditingMode)
+                   Assert.True(Document.VisualEditing)
+                   Assert.Contains("<body>", Document.DHTMLEdit.DocumentHTML)
+                   Document.DHTMLEdit.AppendText("<p>Made visually</p>")
+                   Document.tabEditingMode.SelectedIndex = 0
+                   Ui.UserClick(Document.tabEditingMode)
+                   Assert.False(Document.VisualEditing)
+                   Assert.Contains("<p>Made visually</p>", Document.txtEdit.Text)
+               End Sub)
+    End Sub
+
+End Class
