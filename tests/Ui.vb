@@ -61,14 +61,15 @@ Friend Module Ui
     End Function
 
     ''' <summary>
-    ''' Answers the next dialog of type T (and caption, when given) that is shown, as a user would.
+    ''' Answers the next dialog of type T (and caption, when given) that is shown, as a user would;
+    ''' T as Form stands for the dialogs of Windows Forms itself, such as message boxes.
     ''' </summary>
     Function WhenShown(Of T As Form)(ByVal Respond As Action(Of T), Optional ByVal Caption As String = Nothing) As Answer
         Dim Result As New Answer
         Dim Poll As New Timer With {.Interval = 50}
         AddHandler Poll.Tick, Sub()
                                   For Each Open As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                      If TypeOf Open Is T AndAlso Open.Visible AndAlso (Caption Is Nothing OrElse Open.Text = Caption) Then
+                                      If TypeOf Open Is T AndAlso Open.Visible AndAlso (Caption Is Nothing OrElse Open.Text = Caption) AndAlso (GetType(T) IsNot GetType(Form) OrElse Open.GetType().Assembly Is GetType(Form).Assembly) Then
                                           Poll.Stop()
                                           Result.Seen = True
                                           Respond(CType(Open, T))
