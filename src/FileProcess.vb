@@ -100,12 +100,12 @@ Module FileProcess
     Dim temp2 As Integer
 
     ' Each InStr starts one past the last hit, so temp2 ends on the final backslash. For example,
-    ' "c:\windows\x.y" hits 3, then 11, then 0, so the result is "x.y". Only backslashes count as
-    ' separators, and a string without one is returned unchanged.
-    temp = InStr(t, "\")
+    ' "c:\windows\x.y" hits 3, then 11, then 0, so the result is "x.y". Backslashes and, for paths
+    ' on Mono, forward slashes count as separators; a string without one is returned unchanged.
+    temp = InStr(Replace(t, "/", "\"), "\")
     Do While temp <> 0
       temp2 = temp
-      temp = InStr(temp2 + 1, t, "\")
+      temp = InStr(temp2 + 1, Replace(t, "/", "\"), "\")
     Loop
 
     StripFileNamePath = t

@@ -64,7 +64,7 @@ Public Class StartTests
                    IO.Directory.CreateDirectory(Folder)
                    IO.File.WriteAllText(IO.Path.Combine(Folder, "page.htm"), "<p>Hi</p>")
                    Dim Main As frmMain = Ui.StartMain()
-                   Main.OpenDocument(Folder.Replace("/", "\") & "\page.htm")
+                   Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
                    Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
                    Assert.Equal("<p>Hi</p>", Ui.ActiveDocument(Main).txtEdit.Text)
                    Dim NotFound As Ui.Answer = Ui.WhenMessage("File Not Found")

@@ -25,7 +25,10 @@ Friend Module Ui
                                            End Sub)
         Worker.SetApartmentState(Threading.ApartmentState.STA)
         Worker.Start()
-        Worker.Join()
+        If Not Worker.Join(120000) Then
+            Worker.Abort()
+            Throw New TimeoutException("A dialog was left unanswered")
+        End If
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -101,7 +104,7 @@ Friend Module Ui
     Sub ChooseFile(ByVal FileDialogForm As Form, ByVal Path As String)
         Dim FileNameBox As ComboBox = FileDialogForm.Controls.OfType(Of ComboBox).First(Function(Box) Box.DropDownStyle = ComboBoxStyle.DropDown)
         FileNameBox.Text = Path
-        Click(FileDialogForm, If(FileDialogForm.Text = "Save As", "Save", "Open"))
+        Click(FileDialogForm, If(FileDialogForm.Controls.OfType(Of Button).Any(Function(Choice) Choice.Text = "Save"), "Save", "Open"))
     End Sub
 
     ''' <summary>Raises a control's Click as a mouse click on it does.</summary>
