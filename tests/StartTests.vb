@@ -67,6 +67,13 @@ Public Class StartTests
                    Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
                    Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
                    Assert.Equal("<p>Hi</p>", Ui.ActiveDocument(Main).txtEdit.Text)
+                   Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
+                   Assert.Equal(1, Main.MdiChildren.Length)
+                   IO.File.WriteAllText(IO.Path.Combine(Folder, "style.css"), "p { color: red }")
+                   Main.OpenDocument(IO.Path.Combine(Folder, "style.css"))
+                   Assert.Equal("style.css", Main.ActiveMdiChild.Text)
+                   Assert.Equal(1, Ui.ActiveDocument(Main).tabEditingMode.TabPages.Count)
+                   Main.MdiChildren(0).Close()
                    Dim NotFound As Ui.Answer = Ui.WhenMessage("File Not Found")
                    Main.OpenDocument(IO.Path.Combine(Folder, "missing.htm"))
                    Assert.True(NotFound.Seen)
@@ -89,6 +96,33 @@ Public Class StartTests
                    Ui.UserClick(Document.tabEditingMode)
                    Assert.False(Document.VisualEditing)
                    Assert.Contains("<p>Made visually</p>", Document.txtEdit.Text)
+
+                   Document.tabEditingMode.SelectedIndex = 1
+                   Ui.UserClick(Document.tabEditingMode)
+                   Document.DHTMLEdit.Select(Document.DHTMLEdit.Text.IndexOf("Made"), 4)
+                   Main.btnBold.PerformClick()
+                   Assert.Contains("<p><b>Made</b> visually</p>", Document.DHTMLEdit.DocumentHTML)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheEditingModeChoiceOpensTheDocumentVisuallyAndIsRemembered()
+        Ui.Run(Sub()
+                   Ui.Settings("ShowSplashScreen", "false", "RunAsMode", "1")
+                   Dim Question As Ui.Answer = Ui.WhenShown(Of frmEditingMode)(Sub(Dialog)
+                                                                                  Dialog.optVisualEdit.Checked = True
+                                                                                  Dialog.chkAlwaysUse.Checked = True
+                                                                                  Dialog.cmdOK.PerformClick()
+                                                                              End Sub)
+                   Dim Main As frmMain = Ui.StartMain()
+                   Assert.True(Question.Seen)
+                   Dim Document As frmWrite = Ui.ActiveDocument(Main)
+                   Assert.True(Document.VisualEditing)
+                   Assert.Equal(1, Document.tabEditingMode.SelectedIndex)
+                   Assert.Contains("<title>Enter_Title_Here</title>", Document.DHTMLEdit.DocumentHTML)
+                   Assert.Equal("false", GetSetting("Koala Edit", "Settings", "AskEditingMode"))
+                   Main.mnuNew.PerformClick()
+                   Assert.True(Ui.ActiveDocument(Main).VisualEditing)
                End Sub)
     End Sub
 
