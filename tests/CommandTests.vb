@@ -1,26 +1,12 @@
 ''' <summary>frmMain's menu items, toolbar buttons, quick-start links, tab bar and clipboard timer.</summary>
 Public Class CommandTests
 
-    Private Function StartWith(ByVal Text As String) As frmMain
-        Ui.QuietSettings()
-        Dim Main As frmMain = Ui.StartMain()
-        Ui.ActiveDocument(Main).txtEdit.Text = Text
-        Ui.ActiveDocument(Main).txtEdit.Select(0, 0)
-        Return Main
-    End Function
-
-    Private Function NewFolder() As String
-        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        IO.Directory.CreateDirectory(Folder)
-        Return Folder
-    End Function
-
     <Fact>
     Public Sub SaveAndSaveAsWriteTheFileAndRetitleTheWindow()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<p>first</p>")
+                   Dim Main As frmMain = Ui.StartWith("<p>first</p>")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
-                   Dim Folder As String = NewFolder()
+                   Dim Folder As String = Ui.NewFolder()
                    Ui.WhenShown(Of Form)(Sub(Dialog) Ui.ChooseFile(Dialog, Folder & "/saved.htm"), "Save")
                    Main.btnSave.PerformClick()
                    Assert.Equal("<p>first</p>", IO.File.ReadAllText(Folder & "/saved.htm"))
@@ -41,7 +27,7 @@ Public Class CommandTests
     <Fact>
     Public Sub CloseDocumentAsksToSaveChangesAndCloses()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<p>changed</p>")
+                   Dim Main As frmMain = Ui.StartWith("<p>changed</p>")
                    Dim Kept As Ui.Answer = Ui.WhenMessage("Save Changes to Untitled 1?", "Cancel")
                    Main.mnuCloseDocument.PerformClick()
                    Assert.True(Kept.Seen)
@@ -78,7 +64,7 @@ Public Class CommandTests
     <Fact>
     Public Sub CutCopyPasteClearAndSelectAll()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("hello world")
+                   Dim Main As frmMain = Ui.StartWith("hello world")
                    Dim Edit As RichTextBox = Ui.ActiveDocument(Main).txtEdit
                    Edit.Select(0, 5)
                    Main.mnuCopy.PerformClick()
@@ -100,7 +86,7 @@ Public Class CommandTests
     <Fact>
     Public Sub FormattingWrapsTheSelectionOrPutsTheCaretBetweenTheTags()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("word")
+                   Dim Main As frmMain = Ui.StartWith("word")
                    Dim Edit As RichTextBox = Ui.ActiveDocument(Main).txtEdit
                    Edit.Select(0, 4)
                    Main.btnBold.PerformClick()
@@ -119,7 +105,7 @@ Public Class CommandTests
     <Fact>
     Public Sub InsertCommandsPutTheirCodeAtTheCaret()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Dim Edit As RichTextBox = Document.txtEdit
                    Main.btnInsertBullet.PerformClick()
@@ -137,7 +123,7 @@ Public Class CommandTests
                    Main.mnuInsertHyperlink.PerformClick()
                    Assert.Equal("<a href=""http://www.example.org/"">Example</a>", Edit.Text)
 
-                   Dim Folder As String = NewFolder()
+                   Dim Folder As String = Ui.NewFolder()
                    IO.Directory.CreateDirectory(Folder & "/images")
                    IO.File.WriteAllText(Folder & "/images/logo.gif", "GIF89a")
                    Document.FilePathLocation = Folder & "/page.htm"
@@ -163,7 +149,7 @@ Public Class CommandTests
     <Fact>
     Public Sub RefreshColoursElementsAttributesAndValues()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<a href=""x"">link</a>")
+                   Dim Main As frmMain = Ui.StartWith("<a href=""x"">link</a>")
                    Dim Edit As RichTextBox = Ui.ActiveDocument(Main).txtEdit
                    Main.mnuRefresh.PerformClick()
                    Assert.Equal("<a href=""x"">link</a>", Edit.Text)
@@ -182,7 +168,7 @@ Public Class CommandTests
     <Fact>
     Public Sub WordWrapAndTheQuickStartBarToggleAndAreStored()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Main.mnuWordWrap.PerformClick()
                    Assert.False(Ui.ActiveDocument(Main).txtEdit.WordWrap)
                    Assert.Equal("false", GetSetting("Koala Edit", "Settings", "WordWrap"))
@@ -198,7 +184,7 @@ Public Class CommandTests
     <Fact>
     Public Sub TheTabBarActivatesTheClickedDocument()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Main.btnNew.PerformClick()
                    Assert.Equal("Untitled 2", Main.ActiveMdiChild.Text)
                    Assert.Equal(2, Main.tabDocuments.TabPages.Count)
@@ -211,7 +197,7 @@ Public Class CommandTests
     <Fact>
     Public Sub ThePasteButtonFollowsTheClipboard()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Clipboard.SetText("text")
                    Ui.Wait(300)
                    Assert.True(Main.btnPaste.Enabled)
@@ -225,7 +211,7 @@ Public Class CommandTests
     <Fact>
     Public Sub PrintPreviewProducesPagesOfTheSourceText()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith(Replace(Space(300), " ", "<p>A line of the page's source text.</p>" & vbLf))
+                   Dim Main As frmMain = Ui.StartWith(Replace(Space(300), " ", "<p>A line of the page's source text.</p>" & vbLf))
                    Dim Pages As Integer
                    Dim Document As Drawing.Printing.PrintDocument = GetType(frmMain).GetField("_pdoc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)
                    AddHandler Document.PrintPage, Sub(Sender, e) Pages += 1
@@ -241,7 +227,7 @@ Public Class CommandTests
     <Fact>
     Public Sub SpellingInTheFreeEditionOffersTheUpgrade()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("Helo")
+                   Dim Main As frmMain = Ui.StartWith("Helo")
                    Dim Offer As Ui.Answer = Ui.WhenMessage("Koala Edit Plus Feature", "No")
                    Main.btnSpelling.PerformClick()
                    Assert.True(Offer.Seen)
@@ -252,7 +238,7 @@ Public Class CommandTests
     <Fact>
     Public Sub OptionsAreSavedAndReadBack()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Ui.WhenShown(Of frmOptions)(Sub(Dialog)
                                                    Assert.True(Dialog.chkColourCode.Checked)
                                                    Dialog.chkColourCode.Checked = False
@@ -270,6 +256,31 @@ Public Class CommandTests
                    Assert.False(ReadBack)
                    Main.mnuNew.PerformClick()
                    Assert.Equal("<p>start</p>", Ui.ActiveDocument(Main).txtEdit.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewInTheBrowserAsksToSaveAnUntitledDocumentFirst()
+        Ui.Run(Sub()
+                   Dim Main As frmMain = Ui.StartWith("<p>preview</p>")
+                   Dim Asked As Ui.Answer = Ui.WhenMessage("Preview in Web Browser", "No")
+                   Main.btnPreviewInBrowser.PerformClick()
+                   Assert.True(Asked.Seen)
+                   Assert.Null(Ui.ActiveDocument(Main).FilePathLocation)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheVersion()
+        Ui.Run(Sub()
+                   Dim Main As frmMain = Ui.StartWith("")
+                   Dim Version As String = Nothing
+                   Ui.WhenShown(Of About)(Sub(Dialog)
+                                              Version = Dialog.lblProductVersion.Text
+                                              Dialog.cmdOK.PerformClick()
+                                          End Sub)
+                   Main.mnuAbout.PerformClick()
+                   Assert.Equal("Version 1.0.0.0", Version)
                End Sub)
     End Sub
 

@@ -1,18 +1,10 @@
 ''' <summary>The six dialogs, each opened by the program's own command and answered as a user does.</summary>
 Public Class DialogTests
 
-    Private Function StartWith(ByVal Text As String) As frmMain
-        Ui.QuietSettings()
-        Dim Main As frmMain = Ui.StartMain()
-        Ui.ActiveDocument(Main).txtEdit.Text = Text
-        Ui.ActiveDocument(Main).txtEdit.Select(0, 0)
-        Return Main
-    End Function
-
     <Fact>
     Public Sub FindSelectsTheNextMatchAndReplaceAllReplacesEveryOne()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("one two one")
+                   Dim Main As frmMain = Ui.StartWith("one two one")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Dim Found As String = Nothing
                    Dim NotFound As Ui.Answer = Nothing
@@ -44,7 +36,7 @@ Public Class DialogTests
     <Fact>
     Public Sub GoToMovesToACharacterAndALineAndRefusesANumberPastTheEnd()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("abcdef" & vbLf & "line2" & vbLf & "line3")
+                   Dim Main As frmMain = Ui.StartWith("abcdef" & vbLf & "line2" & vbLf & "line3")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Ui.WhenShown(Of frmGoToCharacter)(Sub(Dialog)
                                                          Dialog.txtNumber.Text = "5"
@@ -75,7 +67,7 @@ Public Class DialogTests
     <Fact>
     Public Sub ZoomChangesTheZoomFactorAndCancelKeepsIt()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<p>zoom</p>")
+                   Dim Main As frmMain = Ui.StartWith("<p>zoom</p>")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Ui.WhenShown(Of frmZoomLevel)(Sub(Dialog)
                                                      Dialog.nudZoom.Value = 200
@@ -95,7 +87,7 @@ Public Class DialogTests
     <Fact>
     Public Sub AnInsertedTableLandsAtTheCaret()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<body></body>")
+                   Dim Main As frmMain = Ui.StartWith("<body></body>")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Document.txtEdit.Select(6, 0)
                    Ui.WhenShown(Of frmInsTable)(Sub(Dialog)
@@ -115,7 +107,7 @@ Public Class DialogTests
     <Fact>
     Public Sub TheLargePasteTipTurnsColourCodingOffAndIsNotShownAgain()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("")
+                   Dim Main As frmMain = Ui.StartWith("")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Clipboard.SetText(Replace(Space(10000), " ", "<b>x</b>."))
                    Ui.WhenShown(Of frmDesignTip)(Sub(Dialog)
@@ -142,7 +134,7 @@ Public Class DialogTests
     <Fact>
     Public Sub SpellingOffersSuggestionsAndChangeCorrectsTheWord()
         Ui.Run(Sub()
-                   Dim Main As frmMain = StartWith("<p class=""xqz"">Helo wrold</p>")
+                   Dim Main As frmMain = Ui.StartWith("<p class=""xqz"">Helo wrold</p>")
                    Dim Document As frmWrite = Ui.ActiveDocument(Main)
                    Dim Offered As New List(Of String)
                    Ui.WhenShown(Of SpellingDialogForm)(Sub(Dialog)

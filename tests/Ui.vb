@@ -59,7 +59,22 @@ Friend Module Ui
         Return Main
     End Function
 
-    Function ActiveDocument(ByVal Main As frmMain) As frmWrite
+    ''' <summary>Starts the main window quietly with its untitled document holding Text, caret at the start.</summary>
+    Function StartWith(ByVal Text As String) As frmMain
+        QuietSettings()
+        Dim Main As frmMain = StartMain()
+        ActiveDocument(Main).txtEdit.Text = Text
+        ActiveDocument(Main).txtEdit.Select(0, 0)
+        Return Main
+    End Function
+
+    Function NewFolder() As String
+        Dim Folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(Folder)
+        Return Folder
+    End Function
+
+        Function ActiveDocument(ByVal Main As frmMain) As frmWrite
         Return CType(Main.ActiveMdiChild, frmWrite)
     End Function
 
