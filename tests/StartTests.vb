@@ -33,6 +33,22 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub AfterAnUpgradeTheEditionQuestionIsAskedAgainOnce()
+        Ui.Run(Sub()
+                   Ui.QuietSettings("CurrentVersion", "0.9.0")
+                   Dim Registration As Ui.Answer = Ui.WhenShown(Of frmRegistration)(Sub(Dialog)
+                                                                                       Dialog.optKoalaEditFree.Checked = True
+                                                                                       Dialog.chkRegister.Checked = False
+                                                                                       Dialog.cmdContinue.PerformClick()
+                                                                                   End Sub)
+                   Ui.StartMain()
+                   Assert.True(Registration.Seen)
+                   Assert.Equal("1.0.0", GetSetting("Koala Edit", "Settings", "CurrentVersion"))
+                   Assert.False(General_Procedures.SessionUpgradingKoalaEdit())
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheLicenceCheckRefusesAStoredAndATypedCode()
         Ui.Run(Sub()
                    Ui.QuietSettings("RegStatus", "AB12C-34DEF-5GH6I")
