@@ -216,7 +216,10 @@ Public Class CommandTests
                    Dim Document As Drawing.Printing.PrintDocument = GetType(frmMain).GetField("_pdoc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main)
                    AddHandler Document.PrintPage, Sub(Sender, e) Pages += 1
                    Ui.WhenShown(Of PrintPreviewDialog)(Sub(Preview)
-                                                           Ui.Wait(1000)
+                                                           For Waited As Integer = 1 To 100
+                                                               If Pages >= 2 Then Exit For
+                                                               Ui.Wait(100)
+                                                           Next
                                                            Preview.Close()
                                                        End Sub)
                    Main.btnPrintPreview.PerformClick()
