@@ -99,6 +99,11 @@ Public Class CommandTests
                    Edit.Select(0, Edit.TextLength)
                    Main.btnCentre.PerformClick()
                    Assert.Equal("<p align=""center""><b>word</b><b></b></p>", Edit.Text)
+                   Edit.Text = "word"
+                   Edit.Select(0, 4)
+                   Ui.WhenShown(Of Form)(Sub(Dialog) Ui.Click(Dialog, "OK"), "Font")
+                   Main.mnuFormatFont.PerformClick()
+                   Assert.Matches("^<font face=""[^""]+"" size=\d[^>]* color=""#?\w+"">word</font>$", Edit.Text)
                End Sub)
     End Sub
 
