@@ -89,10 +89,13 @@ Public Class StartTests
                    Assert.Equal("style.css", Main.ActiveMdiChild.Text)
                    Assert.Equal(1, Ui.ActiveDocument(Main).tabEditingMode.TabPages.Count)
                    Main.MdiChildren(0).Close()
+                   Dim Dropped As New DataObject(DataFormats.FileDrop, {IO.Path.Combine(Folder, "page.htm")})
+                   GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {New DragEventArgs(Dropped, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                   Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
                    Dim NotFound As Ui.Answer = Ui.WhenMessage("File Not Found")
                    Main.OpenDocument(IO.Path.Combine(Folder, "missing.htm"))
                    Assert.True(NotFound.Seen)
-                   Assert.Equal(1, Main.MdiChildren.Length)
+                   Assert.Equal(2, Main.MdiChildren.Length)
                End Sub)
     End Sub
 
