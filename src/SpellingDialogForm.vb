@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Checks the spelling of a document's text outside its HTML tags with a Hunspell dictionary
-''' (dictionary.aff and .dic beside the program). Start finds the misspelt words; ShowDialog then
+''' (the language's .aff and .dic files beside the program). Start finds the misspelt words; ShowDialog then
 ''' offers each in turn with suggestions.
 ''' </summary>
 Public Class SpellingDialogForm
@@ -50,12 +50,13 @@ Public Class SpellingDialogForm
         Document.SelectionStart = Word.Index + Shift
         Document.SelectionLength = Word.Length
         txtNotInDictionary.Text = Word.Value
+        txtChangeTo.Text = Word.Value
         lstSuggestions.Items.Clear()
         For Each Suggestion As String In Dictionary.Suggest(Word.Value)
             lstSuggestions.Items.Add(Suggestion)
         Next
+        ' Selecting the first suggestion puts it in the Change To box.
         If lstSuggestions.Items.Count > 0 Then lstSuggestions.SelectedIndex = 0
-        txtChangeTo.Text = IIf(lstSuggestions.Items.Count > 0, lstSuggestions.Items(0), Word.Value)
     End Sub
 
     Private Sub SpellingDialogForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
