@@ -484,7 +484,7 @@ Partial Public Class frmMain
             X = Me.MdiChildren(I)
             TempForm = X
             If TempForm.FilePathLocation = RequestedFile Then
-                TempForm.Focus()
+                TempForm.Activate()
                 Exit Sub
             End If
         Next
@@ -916,6 +916,7 @@ CatchAllErrors:
                 Me.StartPosition = FormStartPosition.CenterScreen
                 Me.WindowState = FormWindowState.Maximized
             Else
+                Me.StartPosition = FormStartPosition.Manual
                 Me.WindowState = FormWindowState.Normal
                 ' Defaults when nothing is stored are position 10,10 and size 640 by 420. A
                 ' non-numeric stored value makes CInt fail, and On Error Resume Next skips that

@@ -82,12 +82,13 @@ Public Class StartTests
                    Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
                    Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
                    Assert.Equal("<p>Hi</p>", Ui.ActiveDocument(Main).txtEdit.Text)
-                   Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
-                   Assert.Equal(1, Main.MdiChildren.Length)
                    IO.File.WriteAllText(IO.Path.Combine(Folder, "style.css"), "p { color: red }")
                    Main.OpenDocument(IO.Path.Combine(Folder, "style.css"))
                    Assert.Equal("style.css", Main.ActiveMdiChild.Text)
                    Assert.Equal(1, Ui.ActiveDocument(Main).tabEditingMode.TabPages.Count)
+                   Main.OpenDocument(IO.Path.Combine(Folder, "page.htm"))
+                   Assert.Equal(2, Main.MdiChildren.Length)
+                   Assert.Equal("page.htm", Main.ActiveMdiChild.Text)
                    Main.MdiChildren(0).Close()
                    Dim Dropped As New DataObject(DataFormats.FileDrop, {IO.Path.Combine(Folder, "page.htm")})
                    GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main, {New DragEventArgs(Dropped, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
@@ -96,6 +97,19 @@ Public Class StartTests
                    Main.OpenDocument(IO.Path.Combine(Folder, "missing.htm"))
                    Assert.True(NotFound.Seen)
                    Assert.Equal(2, Main.MdiChildren.Length)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheWindowComesBackWhereItWasClosed()
+        Ui.Run(Sub()
+                   Ui.QuietSettings()
+                   Dim Main As frmMain = Ui.StartMain()
+                   Main.WindowState = FormWindowState.Normal
+                   Main.Bounds = New Drawing.Rectangle(30, 20, 700, 500)
+                   Main.Close()
+                   Main = Ui.StartMain()
+                   Assert.Equal(New Drawing.Rectangle(30, 20, 700, 500), Main.Bounds)
                End Sub)
     End Sub
 
