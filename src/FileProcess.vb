@@ -102,10 +102,11 @@ Module FileProcess
     ' Each InStr starts one past the last hit, so temp2 ends on the final backslash. For example,
     ' "c:\windows\x.y" hits 3, then 11, then 0, so the result is "x.y". Backslashes and, for paths
     ' on Mono, forward slashes count as separators; a string without one is returned unchanged.
-    temp = InStr(Replace(t, "/", "\"), "\")
+    t = Replace(t, "/", "\")
+    temp = InStr(t, "\")
     Do While temp <> 0
       temp2 = temp
-      temp = InStr(temp2 + 1, Replace(t, "/", "\"), "\")
+      temp = InStr(temp2 + 1, t, "\")
     Loop
 
     StripFileNamePath = t

@@ -13,11 +13,11 @@ Module General_Procedures
     Public RegisterOnProgramStart As Boolean
 
     ''' <summary>
-    ''' The licence check. An empty code means the code stored by frmUpgrade.cmdAccept (RegStatus).
-    ''' The issued registration codes are not part of these files, so no code is accepted here.
+    ''' The licence check. An empty code stands for the code stored by frmUpgrade.cmdAccept
+    ''' (RegStatus). The issued registration codes are not part of these files, so no code, typed
+    ''' or stored, is accepted here.
     ''' </summary>
     Public Function CheckStatus(ByVal RegistrationCode As String) As Boolean
-        If RegistrationCode = "" Then RegistrationCode = GetSetting("Koala Edit", "Settings", "RegStatus", "")
         CheckStatus = False
     End Function
 

@@ -492,8 +492,9 @@ Public Class frmWrite
             txtEdit.Select(txtEdit.TextLength - 1, 1)
             txtEdit.SelectedText = ""
         End If
-        SelectionLength = Len(Replace(Mid(SourceText, 1, SelectionStart + SelectionLength), vbCr, "")) - Len(Replace(Mid(SourceText, 1, SelectionStart), vbCr, ""))
-        SelectionStart = Len(Replace(Mid(SourceText, 1, SelectionStart), vbCr, ""))
+        Dim NewStart As Long = Len(Replace(Mid(SourceText, 1, SelectionStart), vbCr, ""))
+        SelectionLength = Len(Replace(Mid(SourceText, 1, SelectionStart + SelectionLength), vbCr, "")) - NewStart
+        SelectionStart = NewStart
     End Sub
 
     '<summary>This procedure handles all undo and redo state registration</summary>

@@ -74,7 +74,7 @@ Friend Module Ui
         Return Folder
     End Function
 
-        Function ActiveDocument(ByVal Main As frmMain) As frmWrite
+    Function ActiveDocument(ByVal Main As frmMain) As frmWrite
         Return CType(Main.ActiveMdiChild, frmWrite)
     End Function
 
