@@ -22,7 +22,7 @@ Module FileProcess
   Public Function ReturnPathFromFile(ByVal RequestedFileName As String) As String
     On Error Resume Next
 
-    ' The name is found with StripFileNamePath. Its first position in the full path, minus 1, is
+    ' The name is found with StripFileNamePath. Its last position in the full path, minus 1, is
     ' the length of the folder part. For example, with "c:\web\a.htm" the name "a.htm" is found at
     ' 8, so Mid takes 7 characters and returns "c:\web\" with its trailing backslash.
     Dim CurrentPosition As Integer
@@ -32,7 +32,7 @@ Module FileProcess
     FileName = StripFileNamePath(RequestedFileName)
  
     ' find current position
-    CurrentPosition = InStr(1, RequestedFileName, FileName, CompareMethod.Binary) - 1
+    CurrentPosition = InStrRev(RequestedFileName, FileName, -1, CompareMethod.Binary) - 1
  
     ' return path
     ReturnPathFromFile = Mid(RequestedFileName, 1, CurrentPosition)

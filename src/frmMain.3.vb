@@ -284,24 +284,25 @@ Error_Capture:
                     FontHTMLCode = FontHTMLCode & " color=" & Chr(34) & LCase(ColorTranslator.ToHtml(SelectedWebpageDocument.cdlFont.Color)) & Chr(34)
                 End If
 
-                ' Each style that is set adds an opening tag to one string and a closing tag to
-                ' the other. Bold alone gives <font face="Arial" ...><b>text</b></font>.
+                ' Each style that is set adds an opening tag to the end of one string and a
+                ' closing tag to the front of the other, so the tags nest. Bold alone gives
+                ' <font face="Arial" ...><b>text</b></font>.
                 If SelectedWebpageDocument.cdlFont.Font.Bold = True Then 'bold
                     FontOpenFontCode = FontOpenFontCode & "<b>"
-                    FontCloseFontCode = FontCloseFontCode & "</b>"
+                    FontCloseFontCode = "</b>" & FontCloseFontCode
                 End If
                 If SelectedWebpageDocument.cdlFont.Font.Italic = True Then 'italic
                     FontOpenFontCode = FontOpenFontCode & "<i>"
-                    FontCloseFontCode = FontCloseFontCode & "</i>"
+                    FontCloseFontCode = "</i>" & FontCloseFontCode
                 End If
 
                 If SelectedWebpageDocument.cdlFont.Font.Underline = True Then 'underline
                     FontOpenFontCode = FontOpenFontCode & "<u>"
-                    FontCloseFontCode = FontCloseFontCode & "</u>"
+                    FontCloseFontCode = "</u>" & FontCloseFontCode
                 End If
                 If SelectedWebpageDocument.cdlFont.Font.Strikeout = True Then 'strikethrough
                     FontOpenFontCode = FontOpenFontCode & "<strike>"
-                    FontCloseFontCode = FontCloseFontCode & "</strike>"
+                    FontCloseFontCode = "</strike>" & FontCloseFontCode
                 End If
 
                 ' Replaces the selection with the wrapped text; with nothing selected, an empty

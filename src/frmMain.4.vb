@@ -815,6 +815,8 @@ ErrorHandler:
 
         'Print the current page
         e.Graphics.DrawString(Mid(AsWrite.txtEdit.Text, a + 1), PrintFont, System.Drawing.Brushes.Black, rectPrintingArea, fmt)
+        PrintFont.Dispose()
+        fmt.Dispose()
 
         'predict how many characters we printed
         a += nCharsPerPage
@@ -988,10 +990,11 @@ CatchAllErrors:
         'Check the command line parameters to see if any files have been sent to Koala Edit
         strCurrentFile = Command()
         ' Command() returns the raw argument text, and the whole string is treated as one path.
-        ' Its first and last characters are dropped to strip the surrounding quotes, so a quoted
-        ' "page.htm" becomes page.htm.
+        ' When it starts with a quote, its first and last characters are dropped to strip the
+        ' surrounding quotes, so a quoted "page.htm" becomes page.htm; a bare path stays whole.
         If strCurrentFile <> "" Then
-            OpenDocument(Mid(strCurrentFile, 2, Len(strCurrentFile) - 2))
+            If Mid(strCurrentFile, 1, 1) = Chr(34) Then strCurrentFile = Mid(strCurrentFile, 2, Len(strCurrentFile) - 2)
+            OpenDocument(strCurrentFile)
         Else
             'Load a new untitled document at startup
             If LCase(GetSetting("Koala Edit", "Settings", "NewDocumentAtStartup", "true")) = "true" Then

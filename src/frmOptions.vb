@@ -213,7 +213,7 @@ Public Class frmOptions
 
         ' Create start-up code message
         If MsgBox("This will reset the start-up code to the default Koala Edit code." & vbCrLf _
-         & vbCrLf & "Do you wish to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, "Reset Start-up Code") = MsgBoxResult.Yes _
+         & vbCrLf & "Do you wish to continue?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Reset Start-up Code") = MsgBoxResult.Yes _
          Then
             txtStartupCode.Text = Text_Resources.ReturnDefaultStartupCode()
         End If

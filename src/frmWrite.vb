@@ -337,7 +337,7 @@ Public Class frmWrite
                 'an accidentally positioned start element was found before an end was found
                 'ensure that the element end is not at the end of a line or at the end of the
                 'highlight period 
-                If InStr(1, Mid(txtColourCode.Text, SyntaxSearchNext, ElementEnd - SyntaxSearchNext), vbCr, CompareMethod.Binary) > 0 Then
+                If InStr(1, Mid(txtColourCode.Text, SyntaxSearchNext + 1, ElementEnd - SyntaxSearchNext), vbCr, CompareMethod.Binary) > 0 Then
                     'the end of the faulty element has been found on the same line as the start element
                     'set the element end to the end of the line
                     ElementEnd = InStr(SetLine + 1, txtColourCode.Text, vbCr, CompareMethod.Binary)
@@ -667,7 +667,7 @@ Public Class frmWrite
         'requests normal text processing
         If VisualEditing = False Then
             'do not try to undo past the original (last) state
-            If UndoRedoPosition < 31 Then
+            If UndoRedoPosition < 30 Then
                 'only allow undos when there is actually something to undo!
                 If UndoContents(UndoRedoPosition + 1) <> "" Then
                     ' Assigning Text drops all colours and raises TextChanged. The restored text
@@ -831,9 +831,9 @@ Public Class frmWrite
         Loop Until LineResult >= LineRequest Or TestLine = 0
 
         'go to the last line found and set to end of last line
-        If TestLine = 0 Then
+        If TestLine = 0 And LineRequest <> 1 Then
             ' The search ran out of line feeds before reaching the requested line, so the caret is
-            ' not moved.
+            ' not moved. Line 1 is always there, even without a line feed.
             MsgBox("The line number you entered exceeds the number of total lines in the document", MsgBoxStyle.Information + MsgBoxStyle.OkOnly, "Go To Line")
             Exit Sub
         End If
@@ -1032,6 +1032,8 @@ SaveDocumentErr:
                 If DHTMLEdit.IsDirty Then SaveWYSIWYG(False)
                 'check to see whether the file was ever saved
                 SaveDocument(FilePathLocation)
+                'a cancelled or failed save keeps the window open
+                If boolDirty Then e.Cancel = True
             ElseIf SaveFile = MsgBoxResult.Cancel Then
                 'cancel closing this window
                 e.Cancel = True
@@ -1067,7 +1069,7 @@ SaveDocumentErr:
     ''' <summary>
     ''' Click, not SelectedIndexChanged, drives the switch, so changing SelectedIndex in code never
     ''' reaches here. Index 0 sends the visual HTML back with a full return to code mode. Index 1
-    ''' reloads the control from txtEdit.
+    ''' reloads the control from txtEdit, unless visual mode is already live and holds the edits.
     ''' </summary>
     Private Sub tabEditingMode_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabEditingMode.Click
         'check to ensure what mode we are currently in
@@ -1077,7 +1079,7 @@ SaveDocumentErr:
             ' SaveWYSIWYG focuses txtEdit only when visual mode was active, so focus is set again
             ' here for the case where code mode was already live.
             txtEdit.Focus()
-        Else
+        ElseIf VisualEditing = False Then
             'editing mode
             DHTMLEdit.NewDocument()
             OpenWYSIWYG(FilePathLocation)

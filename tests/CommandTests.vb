@@ -33,6 +33,12 @@ Public Class CommandTests
                    Assert.True(Kept.Seen)
                    Assert.Equal(1, Main.MdiChildren.Length)
 
+                   Dim SaveCancelled As Ui.Answer = Ui.WhenMessage("Save Changes to Untitled 1?", "Yes")
+                   Ui.WhenShown(Of Form)(Sub(Dialog) Ui.Click(Dialog, "Cancel"), "Save")
+                   Main.mnuCloseDocument.PerformClick()
+                   Assert.True(SaveCancelled.Seen)
+                   Assert.Equal(1, Main.MdiChildren.Length)
+
                    Dim Discarded As Ui.Answer = Ui.WhenMessage("Save Changes to Untitled 1?", "No")
                    Main.mnuCloseDocument.PerformClick()
                    Assert.True(Discarded.Seen)

@@ -101,6 +101,35 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub APathGivenAtTheStartOpensWithOrWithoutQuotes()
+        Ui.Run(Sub()
+                   Ui.QuietSettings("NewDocumentAtStartup", "false")
+                   ' Mono writes changed settings out three seconds after the change. Waiting
+                   ' also keeps this process answering the started program's clipboard checks.
+                   Ui.Wait(4000)
+                   Dim Folder As String = Ui.NewFolder()
+                   For Each Argument As String In {Folder & "/bare.htm", "\""" & Folder & "/quoted.htm\"""}
+                       Dim Page As String = Argument.Replace("\""", "")
+                       IO.File.WriteAllText(Page, "<p>Hi</p>")
+                       Using Program As Process = Process.Start(New ProcessStartInfo("mono", GetType(frmMain).Assembly.Location & " " & Argument) With {.UseShellExecute = False})
+                           Dim Found As Boolean
+                           For Tries As Integer = 1 To 60
+                               Using Search As Process = Process.Start(New ProcessStartInfo("xdotool", "search --name [[]" & IO.Path.GetFileNameWithoutExtension(Page) & "[.]htm[]]") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                                   Search.WaitForExit()
+                                   Found = Search.ExitCode = 0
+                               End Using
+                               If Found Then Exit For
+                               Ui.Wait(500)
+                           Next
+                           Program.Kill()
+                           Program.WaitForExit()
+                           Assert.True(Found, Argument)
+                       End Using
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub TheWindowComesBackWhereItWasClosed()
         Ui.Run(Sub()
                    Ui.QuietSettings()
@@ -124,6 +153,8 @@ Public Class StartTests
                    Assert.True(Document.VisualEditing)
                    Assert.Contains("<body>", Document.DHTMLEdit.DocumentHTML)
                    Document.DHTMLEdit.AppendText("<p>Made visually</p>")
+                   Ui.UserClick(Document.tabEditingMode)
+                   Assert.Contains("<p>Made visually</p>", Document.DHTMLEdit.DocumentHTML)
                    Document.tabEditingMode.SelectedIndex = 0
                    Ui.UserClick(Document.tabEditingMode)
                    Assert.False(Document.VisualEditing)
