@@ -1351,7 +1351,7 @@ CatchAllErrors:
         System.Diagnostics.Process.Start("http://www.webtool.example/hosting.html")
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub mnuRegisterDomain_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuRegisterDomain.Click
         'Register a domain name
         On Error Resume Next
         System.Diagnostics.Process.Start("http://www.webtool.example/domains.html")

@@ -30,13 +30,13 @@ Partial Public Class frmMain
         Me.mnuPrintPreview = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuPrint = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuPageSetup = New System.Windows.Forms.ToolStripMenuItem
-        Me.mnnuDashUpdates = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuDashUpdates = New System.Windows.Forms.ToolStripSeparator
         Me.mnuCheckForUpdates = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDashExit = New System.Windows.Forms.ToolStripSeparator
         Me.mnuExit = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.mnuDashWebHosting = New System.Windows.Forms.ToolStripSeparator
         Me.mnuWebHosting = New System.Windows.Forms.ToolStripMenuItem
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuRegisterDomain = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuDashUpgrade = New System.Windows.Forms.ToolStripSeparator
         Me.mnuUpgrade = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEdit = New System.Windows.Forms.ToolStripMenuItem
@@ -171,7 +171,7 @@ Partial Public Class frmMain
         '
         'mnuFile
         '
-        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNew, Me.mnuOpen, Me.mnuCloseDocument, Me.mnuDashOpen, Me.mnuSave, Me.mnuSaveAs, Me.mnuDashPreviewInBrowser, Me.mnuPreviewInBrowser, Me.mnuDashPrint, Me.mnuPrintPreview, Me.mnuPrint, Me.mnuPageSetup, Me.mnnuDashUpdates, Me.mnuCheckForUpdates, Me.mnuDashExit, Me.mnuExit, Me.ToolStripSeparator1, Me.mnuWebHosting, Me.ToolStripMenuItem1, Me.mnuDashUpgrade, Me.mnuUpgrade})
+        Me.mnuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuNew, Me.mnuOpen, Me.mnuCloseDocument, Me.mnuDashOpen, Me.mnuSave, Me.mnuSaveAs, Me.mnuDashPreviewInBrowser, Me.mnuPreviewInBrowser, Me.mnuDashPrint, Me.mnuPrintPreview, Me.mnuPrint, Me.mnuPageSetup, Me.mnuDashUpdates, Me.mnuCheckForUpdates, Me.mnuDashExit, Me.mnuExit, Me.mnuDashWebHosting, Me.mnuWebHosting, Me.mnuRegisterDomain, Me.mnuDashUpgrade, Me.mnuUpgrade})
         Me.mnuFile.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.mnuFile.Name = "mnuFile"
         Me.mnuFile.Size = New System.Drawing.Size(35, 20)
@@ -267,10 +267,10 @@ Partial Public Class frmMain
         Me.mnuPageSetup.Size = New System.Drawing.Size(316, 22)
         Me.mnuPageSetup.Text = "Print Page Set&up..."
         '
-        'mnnuDashUpdates
+        'mnuDashUpdates
         '
-        Me.mnnuDashUpdates.Name = "mnnuDashUpdates"
-        Me.mnnuDashUpdates.Size = New System.Drawing.Size(313, 6)
+        Me.mnuDashUpdates.Name = "mnuDashUpdates"
+        Me.mnuDashUpdates.Size = New System.Drawing.Size(313, 6)
         '
         'mnuCheckForUpdates
         '
@@ -289,10 +289,10 @@ Partial Public Class frmMain
         Me.mnuExit.Size = New System.Drawing.Size(316, 22)
         Me.mnuExit.Text = "E&xit"
         '
-        'ToolStripSeparator1
+        'mnuDashWebHosting
         '
-        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
-        Me.ToolStripSeparator1.Size = New System.Drawing.Size(313, 6)
+        Me.mnuDashWebHosting.Name = "mnuDashWebHosting"
+        Me.mnuDashWebHosting.Size = New System.Drawing.Size(313, 6)
         '
         'mnuWebHosting
         '
@@ -300,11 +300,11 @@ Partial Public Class frmMain
         Me.mnuWebHosting.Size = New System.Drawing.Size(316, 22)
         Me.mnuWebHosting.Text = "&Host My Website On the Internet..."
         '
-        'ToolStripMenuItem1
+        'mnuRegisterDomain
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(316, 22)
-        Me.ToolStripMenuItem1.Text = "Register a Domain Name..."
+        Me.mnuRegisterDomain.Name = "mnuRegisterDomain"
+        Me.mnuRegisterDomain.Size = New System.Drawing.Size(316, 22)
+        Me.mnuRegisterDomain.Text = "Register a Domain Name..."
         '
         'mnuDashUpgrade
         '

@@ -109,7 +109,6 @@ Partial Public Class frmMain
     Friend WithEvents mnuEdit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUndo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRedo As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents mnuWebLORLENEXSite As System.Windows.Forms.ToolStripMenuItem
     ''' <summary>
     ''' splitInfoBar is a Splitter, which resizes the control docked just before it in the docking
     ''' order. pnlQuickStart and the splitter must therefore stay next to each other in the form's
@@ -131,7 +130,6 @@ Partial Public Class frmMain
     Friend WithEvents lblQuickStartHosting As System.Windows.Forms.Label
     Friend WithEvents lblUsefulWebsites As System.Windows.Forms.Label
     Friend WithEvents lblQuickStartKoalaEditUpgrade As System.Windows.Forms.Label
-    Friend WithEvents lblQuickStartLORLENEXSite As System.Windows.Forms.Label
     Friend WithEvents lblQuickStartHelp As System.Windows.Forms.Label
     Friend WithEvents lblQuickStartTitleKoalaEdit As System.Windows.Forms.Label
     Friend WithEvents lblQuickStartOpenWebpage As System.Windows.Forms.Label
@@ -148,15 +146,15 @@ Partial Public Class frmMain
     ''' while the thread is busy are not queued up.
     ''' </summary>
     Friend WithEvents tmrClipboardCheck As System.Windows.Forms.Timer
-    Friend WithEvents mnnuDashUpdates As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDashUpdates As System.Windows.Forms.ToolStripSeparator
     ''' <summary>
     ''' Controls that use this ImageList pick their images by index or key. Reordering or removing
     ''' images changes which icon those controls show, and an index past the end shows no image.
     ''' </summary>
     Friend WithEvents imlDocumentBar As System.Windows.Forms.ImageList
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegisterDomain As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuCheckForUpdates As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuDashWebHosting As System.Windows.Forms.ToolStripSeparator
     ''' <summary>
     ''' PictureBox1 keeps its default designer name, so handlers refer to it under that name as it
     ''' stands.
