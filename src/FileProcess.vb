@@ -48,7 +48,6 @@ Module FileProcess
     'IGNORE ERRORS
     On Error Resume Next
 
-    Dim ReturnedFileExtension As Object
     Dim FileExtensionPosition As Integer
     Dim FileProgramPathPosition As Integer
 
@@ -75,21 +74,18 @@ Module FileProcess
 
     'Folder name has a "." in it, but no period before the file itself
     If FileProgramPathPosition > FileExtensionPosition Then
-      ReturnedFileExtension = ""
-      GetFileExtension = ReturnedFileExtension
+      GetFileExtension = ""
       Exit Function
     End If
 
     ' if there is no file extension, leave
     If FileExtensionPosition = 0 Then
-      ReturnedFileExtension = ""
-      GetFileExtension = ReturnedFileExtension
+      GetFileExtension = ""
       Exit Function
     End If
 
     ' A trailing dot, as in "a.", gives a length of 0 and so returns "".
-    ReturnedFileExtension = Mid(Filename, FileExtensionPosition + 1, (Len(Filename) - FileExtensionPosition))
-    GetFileExtension = ReturnedFileExtension
+    GetFileExtension = Mid(Filename, FileExtensionPosition + 1, (Len(Filename) - FileExtensionPosition))
   End Function
 
   Public Function StripFileNamePath(ByVal t As String) As String

@@ -28,8 +28,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         If AsWrite.VisualEditing = False Then
 
@@ -65,14 +64,13 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' The dialog builds the markup and only its ImageCode result is read back. An empty result
         ' leaves the document untouched.
         Dim ImageDialog As New frmInsImage
 
         'Specify the parent document file name
-        If CStr(AsWrite.FilePathLocation) <> "" Then
+        If AsWrite.FilePathLocation <> "" Then
             ImageDialog.ParentDocumentFileName = AsWrite.FilePathLocation
         End If
 
@@ -80,13 +78,13 @@ Partial Public Class frmMain
         ImageDialog.ShowDialog(Me)
 
         'Insert the image code if any
-        If CStr(ImageDialog.ImageCode) <> "" Then
+        If ImageDialog.ImageCode <> "" Then
             ' Source mode inserts the returned markup at the caret, replacing any selection.
             ' Visual mode passes it to InsertHTMLCodeToVisualEditor instead of editing txtEdit.
             If AsWrite.VisualEditing = False Then
 
                 'Add the code to the display
-                AsWrite.txtEdit.SelectedText = CStr(ImageDialog.ImageCode)
+                AsWrite.txtEdit.SelectedText = ImageDialog.ImageCode
 
                 'Update the document colour coding
                 AsWrite.UpdateDocumentColourCoding(False)
@@ -103,8 +101,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' Same flow as InsertImage: show the dialog modally, read OutputCode, and insert only when
         ' the result is not empty.
         Dim HyperlinkDialog As New frmInsHyperlink
@@ -113,11 +110,11 @@ Partial Public Class frmMain
         HyperlinkDialog.ShowDialog(Me)
 
         'Insert the hyperlink code if any
-        If CStr(HyperlinkDialog.OutputCode) <> "" Then
+        If HyperlinkDialog.OutputCode <> "" Then
             If AsWrite.VisualEditing = False Then
 
                 'Add the code to the display
-                AsWrite.txtEdit.SelectedText = CStr(HyperlinkDialog.OutputCode)
+                AsWrite.txtEdit.SelectedText = HyperlinkDialog.OutputCode
 
                 'Update the document colour coding
                 AsWrite.UpdateDocumentColourCoding(False)
@@ -138,8 +135,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         'Undo any changes
         AsWrite.PerformUndo()
@@ -150,8 +146,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         'Redo any changes
         AsWrite.PerformRedo()
@@ -162,8 +157,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' Table markup comes from the dialog's OutputCode and follows the same empty check and
         ' source/visual split as images and hyperlinks.
         Dim TableDialog As New frmInsTable
@@ -172,11 +166,11 @@ Partial Public Class frmMain
         TableDialog.ShowDialog(Me)
 
         'Insert the HTML table code if any
-        If CStr(TableDialog.OutputCode) <> "" Then
+        If TableDialog.OutputCode <> "" Then
             If AsWrite.VisualEditing = False Then
 
                 'Add the code to the display
-                AsWrite.txtEdit.SelectedText = CStr(TableDialog.OutputCode)
+                AsWrite.txtEdit.SelectedText = TableDialog.OutputCode
 
                 'Update the document colour coding
                 AsWrite.UpdateDocumentColourCoding(False)
@@ -197,8 +191,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         Dim CharLocation As Integer
         Dim CharRange As Integer
 
@@ -244,8 +237,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         Dim CharLocation As Integer
         Dim CharRange As Integer
 
@@ -288,8 +280,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         Dim CharLocation As Integer
         Dim CharRange As Integer
 
@@ -341,9 +332,6 @@ Partial Public Class frmMain
         'Ensure there is a document open
         If Document_Statistics.ReturnOpenDocuments = 0 Then Exit Sub
 
-        'Set a reference to the active form
-        Dim CurForm As Form
-
         'Set TempType Alignment
         If LCase(Alignment) = "center" Then
             TempType = "center"
@@ -355,8 +343,8 @@ Partial Public Class frmMain
 
         ' The open-document count is checked before the active child is read, so with no document
         ' open the method returns before any cast.
-        CurForm = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        'Set a reference to the active form
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         If AsWrite.VisualEditing = False Then
 
@@ -415,8 +403,7 @@ Partial Public Class frmMain
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         ' On this path the only step is SaveWYSIWYG(True); BeginElement and EndElement are not
         ' used in visual mode.
@@ -470,8 +457,6 @@ Partial Public Class frmMain
         Dim currentData As Object
         Dim fso As Object
         Dim I As Integer
-        Dim ActF As Form
-        Dim X As Form
         Dim TempForm As frmWrite
         Dim CurrentData1 As String
         Dim TempInfo As System.IO.FileInfo
@@ -481,8 +466,7 @@ Partial Public Class frmMain
 
         'Firstly, check to make sure the requested document is not already open
         For I = 0 To Me.MdiChildren.Length - 1
-            X = Me.MdiChildren(I)
-            TempForm = X
+            TempForm = Me.MdiChildren(I)
             If TempForm.FilePathLocation = RequestedFile Then
                 TempForm.Activate()
                 Exit Sub
@@ -499,18 +483,17 @@ Partial Public Class frmMain
         NewDocument(False)
 
         'Set a reference to the active form
-        ActF = Me.ActiveMDIChild
         ' The new window is picked up as ActiveMdiChild after NewDocument(False). Text is loaded
         ' only when that reference is set.
-        TempForm = ActF
-        If Not ActF Is Nothing Then
+        TempForm = Me.ActiveMDIChild
+        If Not TempForm Is Nothing Then
 
             'Display the HTML document in the display
             TempInfo = New System.IO.FileInfo(RequestedFile)
             FileSize = TempInfo.Length
             ' ReadAll is called only for a non-empty file; a zero-length file loads as an empty
             ' string.
-            If CDbl(FileSize.ToString) = 0 Then
+            If FileSize = 0 Then
                 CurrentData1 = ""
             Else
                 CurrentData1 = currentData.ReadAll
@@ -588,8 +571,7 @@ ErrorHandler:
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         'Perform the operation
         If CutData = True Then
@@ -604,8 +586,7 @@ ErrorHandler:
         On Error Resume Next
 
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         AsWrite.PasteData()
     End Sub
 
@@ -625,8 +606,7 @@ ErrorHandler:
         Else
 
             'Set a reference to the active form
-            Dim CurForm As Form = Me.ActiveMDIChild
-            Dim AsWrite As frmWrite = CurForm
+            Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
             AsWrite.CheckDocumentSpelling()
         End If
@@ -639,8 +619,7 @@ ErrorHandler:
     Public Sub UpdateDocumentColourCodingExternally()
         'Update the document colour coding
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         AsWrite.UpdateDocumentColourCoding(False)
     End Sub
 
@@ -687,8 +666,7 @@ ErrorHandler:
     ''' </summary>
     Public Sub PreviewInDefaultWebBrowser()
         'Set a reference to the active form
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' Counts how many times the save prompt has been passed in this call.
         Dim boolFileDirty As Integer
 
@@ -756,8 +734,7 @@ ErrorHandler:
 
         'Set a reference to the active form
         On Error GoTo CatchAllErrors
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' Visual-mode documents go through SaveWYSIWYG(False) before txtEdit.Text is read.
         If AsWrite.VisualEditing = True Then
             AsWrite.SaveWYSIWYG(False)
@@ -850,7 +827,6 @@ CatchAllErrors:
         On Error Resume Next
         Dim DroppedFiles() As String
         Dim I As Integer
-        Dim NewFile As String
 
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
             'Extract string from first array element (the file to open)
@@ -858,10 +834,8 @@ CatchAllErrors:
 
             'Start new Koala Edit documents based on the specified files
             For I = 0 To DroppedFiles.Length - 1
-                NewFile = DroppedFiles(I)
-
                 'Open the file in Koala Edit
-                OpenDocument(NewFile)
+                OpenDocument(DroppedFiles(I))
             Next
         End If
     End Sub
@@ -923,10 +897,10 @@ CatchAllErrors:
                 ' Defaults when nothing is stored are position 10,10 and size 640 by 420. A
                 ' non-numeric stored value makes CInt fail, and On Error Resume Next skips that
                 ' single assignment.
-                Me.Left = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupX", CStr(10)))
-                Me.Top = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupY", CStr(10)))
-                Me.Width = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupWidth", CStr(640)))
-                Me.Height = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupHeight", CStr(420)))
+                Me.Left = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupX", "10"))
+                Me.Top = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupY", "10"))
+                Me.Width = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupWidth", "640"))
+                Me.Height = CInt(GetSetting("Koala Edit", "Settings", "WindowStartupHeight", "420"))
             End If
         Else
             Me.StartPosition = FormStartPosition.CenterScreen
@@ -979,7 +953,7 @@ CatchAllErrors:
         ' The running assembly's major, minor and build file-version parts are written as three
         ' dot-separated numbers only when no CurrentVersion is stored; an existing value is not
         ' overwritten here.
-        If LCase(CStr(GetSetting("Koala Edit", "Settings", "CurrentVersion")) = "") Then
+        If GetSetting("Koala Edit", "Settings", "CurrentVersion") = "" Then
             SaveSetting("Koala Edit", "Settings", "CurrentVersion", _
             CStr(FileVersionInfo.GetVersionInfo(Reflection.Assembly.GetExecutingAssembly.Location).FileMajorPart) + "." + _
             CStr(FileVersionInfo.GetVersionInfo(Reflection.Assembly.GetExecutingAssembly.Location).FileMinorPart) + "." + _
@@ -1067,8 +1041,7 @@ CatchAllErrors:
         'This code is used to zoom the screen
         On Error Resume Next
 
-        Dim CurForm As Form = Me.ActiveMDIChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMDIChild
 
         If AsWrite.VisualEditing = True Then
             AsWrite.SaveWYSIWYG(True)
@@ -1158,8 +1131,7 @@ CatchAllErrors:
     Private Sub mnuClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuClear.Click
         'Remove the selected text
         On Error Resume Next
-        Dim CurForm As Form = Me.ActiveMdiChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMdiChild
         If AsWrite.VisualEditing = True Then
             AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_DELETE)
         Else
@@ -1169,8 +1141,7 @@ CatchAllErrors:
 
     Private Sub mnuSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuSelectAll.Click
         On Error Resume Next
-        Dim CurForm As Form = Me.ActiveMdiChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMdiChild
         If AsWrite.VisualEditing = True Then
             AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_SELECTALL)
         Else
@@ -1190,15 +1161,13 @@ CatchAllErrors:
 
     Private Sub mnuGoToCharacter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGoToCharacter.Click
         On Error Resume Next
-        Dim CurForm As Form = Me.ActiveMdiChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMdiChild
         AsWrite.GoToCharacter()
     End Sub
 
     Private Sub mnuGoToLine_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuGoToLine.Click
         On Error Resume Next
-        Dim CurForm As Form = Me.ActiveMdiChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMdiChild
         AsWrite.GoToLine()
     End Sub
 
@@ -1279,8 +1248,7 @@ CatchAllErrors:
 
     Private Sub mnuWordWrap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuWordWrap.Click
         On Error Resume Next
-        Dim CurForm As Form = Me.ActiveMdiChild
-        Dim AsWrite As frmWrite = CurForm
+        Dim AsWrite As frmWrite = Me.ActiveMdiChild
         mnuWordWrap.Checked = Not mnuWordWrap.Checked
         AsWrite.ChangeWordWrapTextSetting(mnuWordWrap.Checked)
     End Sub

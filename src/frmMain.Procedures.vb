@@ -137,11 +137,10 @@ Error_Capture:
         'Save the selected document
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
-        Dim CurrentMDI As Form = Me.ActiveMdiChild
         ' Implicit conversion of the active child to frmWrite; with no active child the variable
         ' is Nothing, the call below raises an error, and On Error Resume Next swallows it, so
         ' nothing is saved and no message appears.
-        SelectedWebpageDocument = CurrentMDI
+        SelectedWebpageDocument = Me.ActiveMdiChild
         ' Saves to the document's own stored path rather than asking for one.
         SelectedWebpageDocument.SaveDocument(SelectedWebpageDocument.FilePathLocation)
     End Sub
@@ -149,8 +148,7 @@ Error_Capture:
         'Save the selected document with the save as dialog
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
-        Dim CurrentMDI As Form = Me.ActiveMdiChild
-        SelectedWebpageDocument = CurrentMDI
+        SelectedWebpageDocument = Me.ActiveMdiChild
         ' Leaves choosing the path to the document's own save-as routine.
         SelectedWebpageDocument.SaveDocumentAs()
     End Sub
@@ -184,8 +182,7 @@ Error_Capture:
         'Finds the text in the selected document
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
-        Dim CurrentMDI As Form = Me.ActiveMdiChild
-        SelectedWebpageDocument = CurrentMDI 'select current document
+        SelectedWebpageDocument = Me.ActiveMdiChild 'select current document
         ' In visual mode the WYSIWYG content is saved first, so the search that follows runs after
         ' what was edited visually has been stored.
         If SelectedWebpageDocument.VisualEditing = True Then
@@ -198,8 +195,7 @@ Error_Capture:
         'Inserts the code into the WYSIWYG editor
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
-        Dim CurrentMDI As Form = Me.ActiveMdiChild
-        SelectedWebpageDocument = CurrentMDI 'select form
+        SelectedWebpageDocument = Me.ActiveMdiChild 'select form
         ' Late-bound MSHTML chain: document, then its selection, then a range over that selection;
         ' pasteHTML replaces the selected content with the markup, or inserts it at the caret when
         ' nothing is selected.
@@ -255,11 +251,10 @@ Error_Capture:
         'subroutine for formatting font
         On Error Resume Next
         Dim SelectedWebpageDocument As frmWrite 'selected document
-        Dim CurrentMDI As Form = Me.ActiveMdiChild
         Dim FontHTMLCode As String = "" 'font code
         Dim FontOpenFontCode As String = "" 'font code
         Dim FontCloseFontCode As String = "" 'font close code
-        SelectedWebpageDocument = CurrentMDI 'select form
+        SelectedWebpageDocument = Me.ActiveMdiChild 'select form
         If SelectedWebpageDocument.VisualEditing = False Then 'not visual editing
             If SelectedWebpageDocument.cdlFont.ShowDialog() = Windows.Forms.DialogResult.OK Then 'get font information
 

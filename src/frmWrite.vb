@@ -741,9 +741,8 @@ Public Class frmWrite
         ' Visual mode is left first, so the spelling form works on the HTML source in txtEdit.
         If VisualEditing Then SaveWYSIWYG(True)
 
-        ' Declared as Object, so GetLanguage, Start and ShowDialog are bound at run time. The
-        ' dialog is shown only when Start returns True.
-        Dim frmSpelling As Object = New SpellingDialogForm
+        ' The dialog is shown only when Start returns True.
+        Dim frmSpelling As New SpellingDialogForm
         frmSpelling.GetLanguage()
         If frmSpelling.Start(txtEdit) Then
             frmSpelling.ShowDialog()
@@ -1022,7 +1021,7 @@ SaveDocumentErr:
             ' why the reply is tested as Yes or Cancel. Critical (16) plus Question (32) make 48,
             ' the value of Exclamation. A No reply falls through, and the window closes without
             ' saving.
-            Dim SaveFile As MsgBoxResult = MsgBox("Changes made to """ & Me.Text & """ have not yet been saved. Do you want to save changes before closing?" & vbNewLine & vbNewLine & "- Click 'Yes' to save recent changes." & vbNewLine & "- Click 'No' to close this document without saving any changes." & vbNewLine & "- Click 'Cancel' to return to the document without closing it.", CType(MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical + MsgBoxStyle.Question, MsgBoxStyle), "Save Changes to " & Me.Text & Chr(63))
+            Dim SaveFile As MsgBoxResult = MsgBox("Changes made to """ & Me.Text & """ have not yet been saved. Do you want to save changes before closing?" & vbNewLine & vbNewLine & "- Click 'Yes' to save recent changes." & vbNewLine & "- Click 'No' to close this document without saving any changes." & vbNewLine & "- Click 'Cancel' to return to the document without closing it.", MsgBoxStyle.OkCancel + MsgBoxStyle.AbortRetryIgnore + MsgBoxStyle.Critical + MsgBoxStyle.Question, "Save Changes to " & Me.Text & Chr(63))
 
             'process user input
 
