@@ -88,25 +88,26 @@ Module FileProcess
     GetFileExtension = Mid(Filename, FileExtensionPosition + 1, (Len(Filename) - FileExtensionPosition))
   End Function
 
-  Public Function StripFileNamePath(ByVal t As String) As String
+  Public Function StripFileNamePath(ByVal FilePath As String) As String
     ' returns only the filename (x.y) removing the rest (c:\windows\) from c:\windows\x.y
     'ignore errors
     On Error Resume Next
-    Dim temp As Integer
-    Dim temp2 As Integer
+    Dim SeparatorPosition As Integer
+    Dim LastSeparatorPosition As Integer
 
-    ' Each InStr starts one past the last hit, so temp2 ends on the final backslash. For example,
-    ' "c:\windows\x.y" hits 3, then 11, then 0, so the result is "x.y". Backslashes and, for paths
-    ' on Mono, forward slashes count as separators; a string without one is returned unchanged.
-    t = Replace(t, "/", "\")
-    temp = InStr(t, "\")
-    Do While temp <> 0
-      temp2 = temp
-      temp = InStr(temp2 + 1, t, "\")
+    ' Each InStr starts one past the last hit, so LastSeparatorPosition ends on the final
+    ' backslash. For example, "c:\windows\x.y" hits 3, then 11, then 0, so the result is "x.y".
+    ' Backslashes and, for paths on Mono, forward slashes count as separators; a string without
+    ' one is returned unchanged.
+    FilePath = Replace(FilePath, "/", "\")
+    SeparatorPosition = InStr(FilePath, "\")
+    Do While SeparatorPosition <> 0
+      LastSeparatorPosition = SeparatorPosition
+      SeparatorPosition = InStr(LastSeparatorPosition + 1, FilePath, "\")
     Loop
 
-    StripFileNamePath = t
-    If temp2 > 0 Then StripFileNamePath = Mid(t, temp2 + 1)
+    StripFileNamePath = FilePath
+    If LastSeparatorPosition > 0 Then StripFileNamePath = Mid(FilePath, LastSeparatorPosition + 1)
 
   End Function
 

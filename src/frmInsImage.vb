@@ -28,46 +28,46 @@ Public Class frmInsImage
 #End Region
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         'sets the Image code according to the settings set by the user
-        Dim Temp As String = "<img"
+        Dim ImageTag As String = "<img"
 
         ' Attributes are added in a fixed order (src, name, alt, align, width, height, border,
         ' hspace, vspace), and each empty field is left out; text is inserted exactly as typed.
-        If txtSrc.Text <> "" Then Temp = Temp & " src=""" & txtSrc.Text & """"
+        If txtSrc.Text <> "" Then ImageTag = ImageTag & " src=""" & txtSrc.Text & """"
 
-        If txtImgName.Text <> "" Then Temp = Temp & " name=""" & txtImgName.Text & """"
+        If txtImgName.Text <> "" Then ImageTag = ImageTag & " name=""" & txtImgName.Text & """"
 
-        If txtAlt.Text <> "" Then Temp = Temp & " alt=""" & txtAlt.Text & """"
+        If txtAlt.Text <> "" Then ImageTag = ImageTag & " alt=""" & txtAlt.Text & """"
 
         ' The combo box is not a drop-down list, so any typed alignment passes through as well as
         ' the five listed ones.
-        If cboAlignment.Text <> "" Then Temp = Temp & " align=""" & cboAlignment.Text & """"
+        If cboAlignment.Text <> "" Then ImageTag = ImageTag & " align=""" & cboAlignment.Text & """"
 
         ' Text of a NumericUpDown is its formatted value, so with the default range of 0 to 100 an
         ' untouched spinner still writes width="0".
         If chkSpecifySize.Checked = True Then
             'add the width and the height to the tag
 
-            If txtWidth.Text <> "" Then Temp = Temp & " width=""" & txtWidth.Text & """"
+            If txtWidth.Text <> "" Then ImageTag = ImageTag & " width=""" & txtWidth.Text & """"
 
-            If txtHeight.Text <> "" Then Temp = Temp & " height=""" & txtHeight.Text & """"
+            If txtHeight.Text <> "" Then ImageTag = ImageTag & " height=""" & txtHeight.Text & """"
         End If
 
         ' txtBorder starts enabled while chkBorder starts unchecked, but its value only counts
         ' once the box is checked.
         If chkBorder.Checked = True Then
-            If txtBorder.Text <> "" Then Temp = Temp & " border=""" & txtBorder.Text & """"
+            If txtBorder.Text <> "" Then ImageTag = ImageTag & " border=""" & txtBorder.Text & """"
         End If
 
         If chkSpecifyWhiteSpace.Checked = True Then
             'add the hspace and the vspace to the tag
 
-            If txtHSpace.Text <> "" Then Temp = Temp & " hspace=""" & txtHSpace.Text & """"
+            If txtHSpace.Text <> "" Then ImageTag = ImageTag & " hspace=""" & txtHSpace.Text & """"
 
-            If txtVSpace.Text <> "" Then Temp = Temp & " vspace=""" & txtVSpace.Text & """"
+            If txtVSpace.Text <> "" Then ImageTag = ImageTag & " vspace=""" & txtVSpace.Text & """"
         End If
 
-        Temp = Temp & ">"
-        ImageCode = Temp
+        ImageTag = ImageTag & ">"
+        ImageCode = ImageTag
         Me.Close()
     End Sub
 

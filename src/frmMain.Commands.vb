@@ -15,7 +15,7 @@ Partial Public Class frmMain
     ''' advances it by the number of characters fitted on each page and sets it back to zero after
     ''' the last page, so its value carries over between the PrintPage events of one job.
     ''' </summary>
-    Private a As Integer
+    Private PrintedCharacters As Integer
 
     ''' <summary>
     ''' Each editing command here works on Me.ActiveMDIChild cast to frmWrite and branches on
@@ -325,20 +325,20 @@ Partial Public Class frmMain
         'This procedure is used to align the text in a HTML document
         On Error Resume Next
 
-        ' TempType holds the normalised alignment. It is used both to build the source tag and to
-        ' pick the DHTML justify command.
-        Dim TempType As String
+        ' The normalised alignment is used both to build the source tag and to pick the DHTML justify
+        ' command.
+        Dim NormalisedAlignment As String
 
         'Ensure there is a document open
         If Document_Statistics.ReturnOpenDocuments = 0 Then Exit Sub
 
-        'Set TempType Alignment
+        'Set the normalised alignment
         If LCase(Alignment) = "center" Then
-            TempType = "center"
+            NormalisedAlignment = "center"
         ElseIf LCase(Alignment) = "right" Then
-            TempType = "right"
+            NormalisedAlignment = "right"
         Else
-            TempType = "left"
+            NormalisedAlignment = "left"
         End If
 
         ' The open-document count is checked before the active child is read, so with no document
@@ -356,7 +356,7 @@ Partial Public Class frmMain
             CharRange = AsWrite.txtEdit.SelectionLength
 
             'Replace the current selection with the new one
-            AsWrite.txtEdit.SelectedText = "<p align=""" & TempType & """>" & AsWrite.txtEdit.SelectedText & "</p>"
+            AsWrite.txtEdit.SelectedText = "<p align=""" & NormalisedAlignment & """>" & AsWrite.txtEdit.SelectedText & "</p>"
 
             If CharRange > 0 Then
 
@@ -365,12 +365,12 @@ Partial Public Class frmMain
                 ' Example for center: the opening tag <p align="center"> is 18 characters and </p>
                 ' is 4, so a 10-character selection becomes a 32-character one. "left" gives a
                 ' 16-character opening tag and "right" a 17-character one.
-                AsWrite.txtEdit.SelectionLength = CharRange + Len("<p align=""" & TempType & """>") + Len("</p>")
+                AsWrite.txtEdit.SelectionLength = CharRange + Len("<p align=""" & NormalisedAlignment & """>") + Len("</p>")
 
             Else
 
                 'Position the cursor after the inserted text
-                AsWrite.txtEdit.SelectionStart = CharLocation + Len("<p align=""" & TempType & """>")
+                AsWrite.txtEdit.SelectionStart = CharLocation + Len("<p align=""" & NormalisedAlignment & """>")
 
             End If
 
@@ -380,11 +380,11 @@ Partial Public Class frmMain
         Else
 
             'Use the visual editing capabilities of DHTML
-            If TempType = "center" Then
+            If NormalisedAlignment = "center" Then
                 ' Visual mode uses the control's justify commands instead of writing a <p align>
                 ' tag.
                 AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_JUSTIFYCENTER)
-            ElseIf TempType = "right" Then
+            ElseIf NormalisedAlignment = "right" Then
                 AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_JUSTIFYRIGHT)
             Else
                 AsWrite.DHTMLEdit.ExecCommand(DHTMLEDLib.DHTMLEDITCMDID.DECMD_JUSTIFYLEFT)
@@ -453,22 +453,22 @@ Partial Public Class frmMain
         'This procedure is used to open an existing HTML document
         On Error GoTo ErrorHandler
 
-        Dim freeFile As Object
-        Dim currentData As Object
+        Dim DocumentFile As Object
+        Dim DocumentStream As Object
         Dim fso As Object
         Dim I As Integer
-        Dim TempForm As frmWrite
-        Dim CurrentData1 As String
-        Dim TempInfo As System.IO.FileInfo
+        Dim WebpageDocument As frmWrite
+        Dim DocumentText As String
+        Dim DocumentFileInfo As System.IO.FileInfo
         Dim FileSize As Long
         Dim DoNotLoadInVisualEditor As Boolean
         Dim DocumentTip As frmDesignTip
 
         'Firstly, check to make sure the requested document is not already open
         For I = 0 To Me.MdiChildren.Length - 1
-            TempForm = Me.MdiChildren(I)
-            If TempForm.FilePathLocation = RequestedFile Then
-                TempForm.Activate()
+            WebpageDocument = Me.MdiChildren(I)
+            If WebpageDocument.FilePathLocation = RequestedFile Then
+                WebpageDocument.Activate()
                 Exit Sub
             End If
         Next
@@ -476,8 +476,8 @@ Partial Public Class frmMain
         ' The file is opened before NewDocument, so a missing or unreadable file jumps to the
         ' error handler before any blank document window is created.
         fso = CreateObject("Scripting.FileSystemObject")
-        freeFile = fso.GetFile(RequestedFile)
-        currentData = freeFile.OpenAsTextStream(1, 0)
+        DocumentFile = fso.GetFile(RequestedFile)
+        DocumentStream = DocumentFile.OpenAsTextStream(1, 0)
 
         'Create a new document
         NewDocument(False)
@@ -485,36 +485,36 @@ Partial Public Class frmMain
         'Set a reference to the active form
         ' The new window is picked up as ActiveMdiChild after NewDocument(False). Text is loaded
         ' only when that reference is set.
-        TempForm = Me.ActiveMDIChild
-        If Not TempForm Is Nothing Then
+        WebpageDocument = Me.ActiveMDIChild
+        If Not WebpageDocument Is Nothing Then
 
             'Display the HTML document in the display
-            TempInfo = New System.IO.FileInfo(RequestedFile)
-            FileSize = TempInfo.Length
+            DocumentFileInfo = New System.IO.FileInfo(RequestedFile)
+            FileSize = DocumentFileInfo.Length
             ' ReadAll is called only for a non-empty file; a zero-length file loads as an empty
             ' string.
             If FileSize = 0 Then
-                CurrentData1 = ""
+                DocumentText = ""
             Else
-                CurrentData1 = currentData.ReadAll
+                DocumentText = DocumentStream.ReadAll
             End If
 
             'Warn users about performance degredation after 82000 characters
-            If LCase(GetSetting("Koala Edit", "Settings", "HideKoalaTips", "false")) = "false" And Len(CurrentData1) > 82000 Then
+            If LCase(GetSetting("Koala Edit", "Settings", "HideKoalaTips", "false")) = "false" And Len(DocumentText) > 82000 Then
                 DocumentTip = New frmDesignTip
                 DocumentTip.ShowDialog(Me)
                 If DocumentTip.DisableColourCoding = True Then
-                    TempForm.DisableColourCoding()
+                    WebpageDocument.DisableColourCoding()
                 End If
             End If
 
             ' The text is assigned only after the tip dialog, so the choice to disable colour
             ' coding is made before the document holds the large text.
-            TempForm.txtEdit.Text = CurrentData1
+            WebpageDocument.txtEdit.Text = DocumentText
         End If
 
         'Close the object
-        currentData.Close()
+        DocumentStream.Close()
 
         'Depending on the file, or using user defined settings, determine whether to
         'open the file in the visual editor
@@ -524,7 +524,7 @@ Partial Public Class frmMain
             ' OpenWYSIWYG.
             If LCase(GetSetting("Koala Edit", "Settings", "PHPandCSSNoVisualEdit", "true")) = "true" Then
                 DoNotLoadInVisualEditor = True
-                TempForm.tabEditingMode.TabPages.Remove(TempForm.tabEditingMode.TabPages(1))
+                WebpageDocument.tabEditingMode.TabPages.Remove(WebpageDocument.tabEditingMode.TabPages(1))
             End If
         End If
 
@@ -532,30 +532,30 @@ Partial Public Class frmMain
         On Error Resume Next
         ' From here on, errors are ignored rather than reported, so a failure in the title, colour
         ' coding or focus steps does not undo the opened document.
-        TempForm.Text = FileProcess.StripFileNamePath(RequestedFile)
-        TempForm.FilePathLocation = RequestedFile
+        WebpageDocument.Text = FileProcess.StripFileNamePath(RequestedFile)
+        WebpageDocument.FilePathLocation = RequestedFile
         ' Cleared after the text is loaded, so the freshly opened file counts as unmodified;
         ' PreviewInDefaultWebBrowser relies on this flag.
-        TempForm.boolDirty = False
+        WebpageDocument.boolDirty = False
 
         ' OpenWYSIWYG is given FilePathLocation, which is why that property is set just above.
-        If TempForm.VisualEditing Then
+        If WebpageDocument.VisualEditing Then
             If DoNotLoadInVisualEditor = False Then
-                TempForm.OpenWYSIWYG(TempForm.FilePathLocation)
+                WebpageDocument.OpenWYSIWYG(WebpageDocument.FilePathLocation)
             Else
                 'Update changes in colour coding in the document
-                TempForm.UpdateDocumentColourCoding(False)
+                WebpageDocument.UpdateDocumentColourCoding(False)
             End If
         Else
             'Update changes in colour coding in the document
-            TempForm.UpdateDocumentColourCoding(False)
+            WebpageDocument.UpdateDocumentColourCoding(False)
         End If
 
         'Add the document to the 'windows' list in Koala Edit
         RefreshTabDocuments()
 
-        TempForm.BringToFront()
-        TempForm.ActiveControl.Focus()
+        WebpageDocument.BringToFront()
+        WebpageDocument.ActiveControl.Focus()
 
         Exit Sub
 
@@ -668,7 +668,7 @@ ErrorHandler:
         'Set a reference to the active form
         Dim AsWrite As frmWrite = Me.ActiveMDIChild
         ' Counts how many times the save prompt has been passed in this call.
-        Dim boolFileDirty As Integer
+        Dim SavePromptCount As Integer
 
         'Firstly, create a copy of the current document and save it in the user defined location
         If AsWrite.VisualEditing = True Then
@@ -683,7 +683,7 @@ ErrorHandler:
             If AsWrite.FilePathLocation = "" Or AsWrite.boolDirty = True Then
                 'The current document is not required to be saved, as an untitled document or modified document
                 'so firstly, display a dialog box asking the user if they want to save the document to preview it
-                If boolFileDirty >= 1 Then
+                If SavePromptCount >= 1 Then
                     'Exit the sub as the user doesn't want to save the document
                     Exit Sub
                 Else
@@ -696,7 +696,7 @@ ErrorHandler:
                         Exit Sub
                     End If
                 End If
-                boolFileDirty += 1
+                SavePromptCount += 1
             Else
                 'Exit the do loop
                 Exit Do
@@ -725,8 +725,8 @@ ErrorHandler:
     End Sub
 
     ''' <summary>
-    ''' Each call prints one page of txtEdit's source text, starting at offset a and wrapping lines
-    ''' inside the printable rectangle.
+    ''' Each call prints one page of txtEdit's source text, starting at offset PrintedCharacters and
+    ''' wrapping lines inside the printable rectangle.
     ''' </summary>
     Private Sub pdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles pdoc.PrintPage
         'Process:   Print Text To Page
@@ -745,8 +745,8 @@ ErrorHandler:
         Dim nLinesPerPage As Integer
         Dim nCharsPerPage As Integer
         ' MeasureString fills nCharsPerPage with the characters that fit and nLinesPrinted with
-        ' the lines used. Mid is 1-based, so Mid(text, a + 1) starts right after the characters
-        ' already printed.
+        ' the lines used. Mid is 1-based, so Mid(text, PrintedCharacters + 1) starts right after the
+        ' characters already printed.
         Dim nLinesPrinted As Integer
         Dim nHeight As Integer
         Dim nWidth As Integer
@@ -788,26 +788,26 @@ ErrorHandler:
         fmt = New StringFormat(StringFormatFlags.LineLimit)
 
         'Calculate the number of chars that will fit on a page
-        e.Graphics.MeasureString(Mid(AsWrite.txtEdit.Text, a + 1), PrintFont, New SizeF(nWidth, nHeight), fmt, nCharsPerPage, nLinesPrinted)
+        e.Graphics.MeasureString(Mid(AsWrite.txtEdit.Text, PrintedCharacters + 1), PrintFont, New SizeF(nWidth, nHeight), fmt, nCharsPerPage, nLinesPrinted)
 
         'Print the current page
-        e.Graphics.DrawString(Mid(AsWrite.txtEdit.Text, a + 1), PrintFont, System.Drawing.Brushes.Black, rectPrintingArea, fmt)
+        e.Graphics.DrawString(Mid(AsWrite.txtEdit.Text, PrintedCharacters + 1), PrintFont, System.Drawing.Brushes.Black, rectPrintingArea, fmt)
         PrintFont.Dispose()
         fmt.Dispose()
 
         'predict how many characters we printed
-        a += nCharsPerPage
+        PrintedCharacters += nCharsPerPage
 
         'Set hasmorepages property
-        If a < Len(AsWrite.txtEdit.Text) Then
+        If PrintedCharacters < Len(AsWrite.txtEdit.Text) Then
             ' Example: for a 5000-character document where 1800 characters fit per page, pages
-            ' start at characters 1, 1801 and 3601. Once the rest fits, a reaches 5000,
-            ' HasMorePages becomes False and a returns to 0, so the next preview or print starts
-            ' at the top.
+            ' start at characters 1, 1801 and 3601. Once the rest fits, PrintedCharacters reaches
+            ' 5000, HasMorePages becomes False and PrintedCharacters returns to 0, so the next preview
+            ' or print starts at the top.
             e.HasMorePages = True
         Else
             e.HasMorePages = False
-            a = 0
+            PrintedCharacters = 0
         End If
 
         Exit Sub

@@ -370,10 +370,10 @@ Public Class frmWrite
             'declare variables for processing
             'holds element text and holds element name end position
             'also important regarding "SetLine", for searching beginning position for next element
-            Dim Temp2 As String
+            Dim ElementText As String
             ' ElementNameEnd is the one-based position of the first space in the element text, or
             ' 0 when there is none. SyntaxStartChar and SyntaxEndChar are one-based positions
-            ' inside Temp2, used by the value loop.
+            ' inside ElementText, used by the value loop.
             Dim ElementNameEnd, SyntaxStartChar, SyntaxEndChar As Integer
 
             ' The next outer pass searches from just past this end. In "a<b>c<d>", SetLine becomes
@@ -382,7 +382,7 @@ Public Class frmWrite
 
             'process the next part of this element - that is, contents
             'that is, attributes = "", and recolour the contents of this 'element name'
-            Temp2 = txtColourCode.SelectedText
+            ElementText = txtColourCode.SelectedText
 
             'examine the element selection from the ElementNameEnd
             ElementNameEnd = InStr(1, txtColourCode.SelectedText, " ", CompareMethod.Binary)
@@ -392,43 +392,43 @@ Public Class frmWrite
                 ' character before ">". For "<a href=x>" at index 0, the space is at position 3,
                 ' so the selection starts at index 3 with length 10 - 0 - 3 - 1 = 6. That selects
                 ' "href=x" and leaves ">" navy bold.
-                txtColourCode.SelectionStart = SyntaxSearchNext + InStr(1, Temp2, " ", CompareMethod.Binary)
-                txtColourCode.SelectionLength = ElementEnd - SyntaxSearchNext - InStr(1, Temp2, " ", CompareMethod.Binary) - 1
+                txtColourCode.SelectionStart = SyntaxSearchNext + InStr(1, ElementText, " ", CompareMethod.Binary)
+                txtColourCode.SelectionLength = ElementEnd - SyntaxSearchNext - InStr(1, ElementText, " ", CompareMethod.Binary) - 1
                 txtColourCode.SelectionColor = System.Drawing.Color.Teal
                 txtColourCode.SelectionFont = New System.Drawing.Font(txtColourCode.SelectionFont.Name, txtColourCode.SelectionFont.Size, System.Drawing.FontStyle.Regular)
             End If
 
-            ' One-based position in Temp2 of the "=" whose value is being coloured.
+            ' One-based position in ElementText of the "=" whose value is being coloured.
             Dim SyntaxPresence As Integer
 
             'begin processing the syntax names
             SyntaxStartChar = 1
             ' Each pass colours one value and moves SyntaxStartChar to that value's end. The loop
-            ' stops on reaching Len(Temp2) or when no further "=" exists.
-            While SyntaxStartChar <> Len(Temp2)
+            ' stops on reaching Len(ElementText) or when no further "=" exists.
+            While SyntaxStartChar <> Len(ElementText)
                 'the loop will run one more time than the number of attributes present within the selected element
 
                 'ensure document is processing in elements
                 If RunAsModal = False Then Application.DoEvents()
 
                 'get the location of the "=" sign indicating a syntax value
-                If InStr(SyntaxStartChar, Temp2, "=", CompareMethod.Binary) <> 0 Then
+                If InStr(SyntaxStartChar, ElementText, "=", CompareMethod.Binary) <> 0 Then
                     ' A quoted value ends at the next quote after the opening one, searched from
                     ' SyntaxPresence + 2. An unquoted value ends at the next space. When neither
-                    ' is found, the end becomes Len(Temp2) - 1, the character before the closing
-                    ' ">".
-                    SyntaxPresence = InStr(SyntaxStartChar, Temp2, "=", CompareMethod.Binary)
+                    ' is found, the end becomes Len(ElementText) - 1, the character before the
+                    ' closing ">".
+                    SyntaxPresence = InStr(SyntaxStartChar, ElementText, "=", CompareMethod.Binary)
                     'find the end of the attribute value which may be " " or ">"
-                    If Mid(Temp2, SyntaxPresence + 1, 1) = """" Then
+                    If Mid(ElementText, SyntaxPresence + 1, 1) = """" Then
                         'if value in quotes ends in quotes
-                        SyntaxEndChar = InStr(SyntaxPresence + 2, Temp2, """", CompareMethod.Binary)
+                        SyntaxEndChar = InStr(SyntaxPresence + 2, ElementText, """", CompareMethod.Binary)
                     Else
                         'if attribute does not contain quotes ends in a space
-                        SyntaxEndChar = InStr(SyntaxPresence + 2, Temp2, " ", CompareMethod.Binary)
+                        SyntaxEndChar = InStr(SyntaxPresence + 2, ElementText, " ", CompareMethod.Binary)
                     End If
                     'if no end was found, end the value before the closing character
                     If SyntaxEndChar = 0 Then
-                        SyntaxEndChar = Len(Temp2) - 1
+                        SyntaxEndChar = Len(ElementText) - 1
                     End If
                 Else
                     'if not found then stop processing attributes
@@ -450,11 +450,11 @@ Public Class frmWrite
                 ' attribute part.
                 txtColourCode.SelectionColor = System.Drawing.Color.Gray
 
-                ' A start of Len(Temp2) - 1 jumps straight to Len(Temp2), which ends the loop.
-                ' Otherwise the next "=" search begins at this value's end; in the example above,
-                ' the start goes 1, 11, 16, and at 16 no "=" remains.
-                If SyntaxStartChar = Len(Temp2) - 1 Then
-                    SyntaxStartChar = Len(Temp2)
+                ' A start of Len(ElementText) - 1 jumps straight to Len(ElementText), which ends the
+                ' loop. Otherwise the next "=" search begins at this value's end; in the example
+                ' above, the start goes 1, 11, 16, and at 16 no "=" remains.
+                If SyntaxStartChar = Len(ElementText) - 1 Then
+                    SyntaxStartChar = Len(ElementText)
                 Else
                     SyntaxStartChar = SyntaxEndChar
                 End If
@@ -978,11 +978,11 @@ SaveDocumentErr:
         ' When this question is turned off, UserEditVisually stays False and only
         ' DefaultEditingMode can choose the visual view.
         If LCase(GetSetting("Koala Edit", "Settings", "AskEditingMode", "true")) = "true" Then
-            Dim x As New frmEditingMode()
+            Dim EditingModeDialog As New frmEditingMode()
             'show this dialogue modal so the code will stop executing until reply
-            x.ShowDialog(Me)
+            EditingModeDialog.ShowDialog(Me)
             ' EditVisually is read after ShowDialog returns, once the dialog has closed.
-            UserEditVisually = x.EditVisually
+            UserEditVisually = EditingModeDialog.EditVisually
         End If
 
         'if the user has chosen to edit visually or the edit visually option has been set 
@@ -1089,7 +1089,7 @@ SaveDocumentErr:
     ''' KeyPress runs before the typed character is inserted, so the selection colour and font set
     ''' here are what the new character takes. "&gt;" is the only key inserted by hand.
     ''' </summary>
-    Private Sub txtEdit_KeyPress1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEdit.KeyPress
+    Private Sub txtEdit_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEdit.KeyPress
         'procedure controls processing of the "<" and ">" signs
         'on error resume next ensures not to get caught in a loop
         On Error Resume Next
