@@ -17,7 +17,7 @@ Public Class frmFind
 
     Private ReadOnly Property Document() As frmWrite
         Get
-            Return CType(Me.Owner, frmWrite)
+            Return Me.Owner
         End Get
     End Property
 
